@@ -514,6 +514,7 @@ Public Class frmController
     End Sub
 
     Private Sub frmController_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If Me.IsDisposed Then Exit Sub ' Mono raises Shown even when Load's Application.Exit closed the window.
         ' Focus goes to the active form before the modal splash is shown.
         frmController.ActiveForm.Focus()
 

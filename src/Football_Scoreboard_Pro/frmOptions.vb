@@ -25,7 +25,7 @@ Public Class frmOptions
             ' SBOptions is updated before the save, so the stored values are exactly the ones
             ' confirmed in this dialog.
             SBOptions.Copy(PageOptionStore)
-            SBOptions.SaveToRegistry("WelnoVan LLC - Football Scoreboard Pro")
+            SBOptions.SaveToRegistry(cProgramNameOptions)
         End If
         Me.Dispose()
     End Sub

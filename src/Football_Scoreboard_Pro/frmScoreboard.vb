@@ -1050,7 +1050,7 @@ Public Class frmScoreboard
         SBOptions.DigitTypeAdd("DigitType", MD.LED.LEDTypeEnum.Segments)
 
         ' load options (colors, directory, etc.)
-        SBOptions.LoadFromRegistry("SellaLia - Football Scoreboard Pro")
+        SBOptions.LoadFromRegistry(cProgramNameOptions)
 
         ' Forced to 0 after loading from the registry, so the shot clock window starts hidden
         ' whatever was saved. It can still be turned on later through Options.

@@ -8,12 +8,12 @@ Namespace GALRARIX.Handlers
         Private m_UpDownKeysIncrementDecrement As Boolean
         Private m_MultiDigitCalc As Boolean
 
-        Private m_oLEDNumbers As New System.Collections.Generic.List(Of GALRARIX.LED.LEDNumber)
+        Private m_oLEDNumbers As New System.Collections.Generic.List(Of MD.LED.LEDNumber)
         Private m_oCountUpToTime As TimeSpan
         Private m_lClearKey As Keys
         Private m_Enabled As Boolean = True
         Private m_AllowUserInput As Boolean = True
-        Private m_oTimeKeeper As New GALRARIX.Timing.TimeKeeper
+        Private m_oTimeKeeper As New MD.Timing.TimeKeeper
         Private m_TimeEmpty As Boolean
 
         Private Enum ModeEnum
@@ -52,7 +52,7 @@ Namespace GALRARIX.Handlers
         Public Event TimeTicked(ByVal NewTime As TimeSpan)
         Public Event RunningChanged(ByVal NewRunning As Boolean)
 
-        Public Sub New(ByVal MaxTime As TimeSpan, ByVal CanClear As Boolean, ByVal UpDownKeysIncrementDecrement As Boolean, ByVal MultiDigitCalc As Boolean)
+        Public Sub New(ByVal MaxTime As TimeSpan, ByVal CanClear As Boolean, ByVal UpDownKeysIncrementDecrement As Boolean, Optional ByVal MultiDigitCalc As Boolean = False)
             m_oMaxTime = MaxTime
             m_oCountUpToTime = MaxTime
             m_CanClear = CanClear
@@ -62,7 +62,7 @@ Namespace GALRARIX.Handlers
             UpdateValue(AdjustTime(m_oTimeKeeper.ClockTime))
         End Sub
 
-        Public Sub AddLEDNumber(ByRef NewNumber As GALRARIX.LED.LEDNumber)
+        Public Sub AddLEDNumber(ByRef NewNumber As MD.LED.LEDNumber)
             ' Duplicates are ignored so the handlers are never attached twice.
             If m_oLEDNumbers.Contains(NewNumber) Then Exit Sub
 
@@ -73,7 +73,7 @@ Namespace GALRARIX.Handlers
             AddHandler NewNumber.Leave, AddressOf LEDNumberLeave
         End Sub
 
-        Public Sub RemoveLEDNumber(ByRef TheNumber As GALRARIX.LED.LEDNumber)
+        Public Sub RemoveLEDNumber(ByRef TheNumber As MD.LED.LEDNumber)
             If Not m_oLEDNumbers.Contains(TheNumber) Then Exit Sub
 
             m_oLEDNumbers.Remove(TheNumber)
@@ -127,11 +127,11 @@ Namespace GALRARIX.Handlers
             Return True
         End Function
 
-        Public Property CountDirection() As GALRARIX.Timing.TimeKeeper.CountDirectionEnum
+        Public Property CountDirection() As MD.Timing.TimeKeeper.CountDirectionEnum
             Get
                 Return m_oTimeKeeper.Direction
             End Get
-            Set(ByVal value As GALRARIX.Timing.TimeKeeper.CountDirectionEnum)
+            Set(ByVal value As MD.Timing.TimeKeeper.CountDirectionEnum)
                 If value = m_oTimeKeeper.Direction Then Exit Property
 
                 Dim oldRunning As Boolean = m_oTimeKeeper.Running
@@ -222,7 +222,7 @@ Namespace GALRARIX.Handlers
         Private Function AdjustTime(ByVal TheTime As TimeSpan) As TimeSpan
             If TheTime < TimeSpan.Zero Then
                 Return TimeSpan.Zero
-            ElseIf (m_oTimeKeeper.Direction = Timing.TimeKeeper.CountDirectionEnum.Up) AndAlso (TheTime > m_oCountUpToTime) Then
+            ElseIf (m_oTimeKeeper.Direction = MD.Timing.TimeKeeper.CountDirectionEnum.Up) AndAlso (TheTime > m_oCountUpToTime) Then
                 Return m_oCountUpToTime
             ElseIf TheTime > m_oMaxTime Then
                 Return m_oMaxTime
@@ -253,7 +253,7 @@ Namespace GALRARIX.Handlers
             m_sDisplayText = TimeToLEDNumberText(DisplayTime)
             If Not Enabled Then Exit Sub
 
-            For Each oLEDNumber As GALRARIX.LED.LEDNumber In m_oLEDNumbers
+            For Each oLEDNumber As MD.LED.LEDNumber In m_oLEDNumbers
                 oLEDNumber.Text = m_sDisplayText
             Next
         End Sub
@@ -264,7 +264,7 @@ Namespace GALRARIX.Handlers
 
             Dim lSeconds As Int64 = TheTime.Ticks
             'adjust upwards so we get the correct display numbers
-            If m_oTimeKeeper.Direction = Timing.TimeKeeper.CountDirectionEnum.Down Then
+            If m_oTimeKeeper.Direction = MD.Timing.TimeKeeper.CountDirectionEnum.Down Then
                 On Error Resume Next
                 ' Counting down, one tick short of a second is added so the integer division
                 ' rounds up: 4.2 s = 42,000,000 ticks + 9,999,999 = 51,999,999, shown as 5, while

@@ -1,0 +1,293 @@
+Namespace MD.LED
+    ''' <summary>
+    ''' Shows a time text such as "20:00" or "45.3" as groups of LED digits (one group per entry of
+    ''' Parts) with ':' or '.' drawn between them in SeparatorColor.
+    ''' </summary>
+    Public Class LEDTime
+        Inherits Control
+
+        ''' <summary>
+        ''' Interpreted: the text is split at ':' and '.' into the digit groups.
+        ''' </summary>
+        Public Enum TextModeEnum
+            Interpreted = 0
+        End Enum
+
+#Region "   Private Vars"
+
+        Private m_DigitType As LEDTypeEnum = LEDTypeEnum.Segments
+        Private m_oFontDigitFont As Font = Control.DefaultFont
+        Private m_iFontSize As Integer = 0
+        Private m_iPaddingHoriz As Integer = 2
+        Private m_iPaddingVertical As Integer = 2
+        Private m_iSpacing As Integer = 4
+        Private m_iPaddingSeparator As Integer = 3
+        Private m_lParts() As Long = New Long() {99, 99}
+        Private m_ShowSeparators As Boolean = True
+        Private m_oSeparatorColor As Color = Color.White
+        Private m_TextMode As TextModeEnum = TextModeEnum.Interpreted
+
+#End Region
+
+        Public Sub New()
+            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or _
+                     ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
+            Me.TabStop = True
+            Me.BackColor = Color.Black
+            Me.ForeColor = Color.Red
+        End Sub
+
+#Region "   Public Properties"
+
+        Public Property DigitType() As LEDTypeEnum
+            Get
+                Return m_DigitType
+            End Get
+            Set(ByVal value As LEDTypeEnum)
+                m_DigitType = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The font whose family and style draw the digits when DigitType is Font.
+        ''' </summary>
+        Public Property FontDigitFont() As Font
+            Get
+                Return m_oFontDigitFont
+            End Get
+            Set(ByVal value As Font)
+                m_oFontDigitFont = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Digit height in pixels at the designed size (Height - 2 * PaddingVertical); the drawing
+        ''' scales with the present height.
+        ''' </summary>
+        Public Property FontSize() As Integer
+            Get
+                Return m_iFontSize
+            End Get
+            Set(ByVal value As Integer)
+                m_iFontSize = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property PaddingHoriz() As Integer
+            Get
+                Return m_iPaddingHoriz
+            End Get
+            Set(ByVal value As Integer)
+                m_iPaddingHoriz = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property PaddingVertical() As Integer
+            Get
+                Return m_iPaddingVertical
+            End Get
+            Set(ByVal value As Integer)
+                m_iPaddingVertical = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Gap between digits at the designed size.
+        ''' </summary>
+        Public Property Spacing() As Integer
+            Get
+                Return m_iSpacing
+            End Get
+            Set(ByVal value As Integer)
+                m_iSpacing = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Space on each side of a separator at the designed size.
+        ''' </summary>
+        Public Property PaddingSeparator() As Integer
+            Get
+                Return m_iPaddingSeparator
+            End Get
+            Set(ByVal value As Integer)
+                m_iPaddingSeparator = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The largest value of each digit group; {99, 99} gives two groups of two digits.
+        ''' </summary>
+        Public Property Parts() As Long()
+            Get
+                Return m_lParts
+            End Get
+            Set(ByVal value As Long())
+                m_lParts = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property ShowSeparators() As Boolean
+            Get
+                Return m_ShowSeparators
+            End Get
+            Set(ByVal value As Boolean)
+                m_ShowSeparators = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property SeparatorColor() As Color
+            Get
+                Return m_oSeparatorColor
+            End Get
+            Set(ByVal value As Color)
+                m_oSeparatorColor = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property TextMode() As TextModeEnum
+            Get
+                Return m_TextMode
+            End Get
+            Set(ByVal value As TextModeEnum)
+                m_TextMode = value
+                Invalidate()
+            End Set
+        End Property
+
+#End Region
+
+#Region "   Overrides"
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnForeColorChanged(ByVal e As EventArgs)
+            MyBase.OnForeColorChanged(e)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
+            MyBase.OnBackColorChanged(e)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Me.Focus()
+        End Sub
+
+        ''' <summary>
+        ''' Arrow keys and Enter go to KeyDown instead of moving focus.
+        ''' </summary>
+        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
+            Select Case keyData And Keys.KeyCode
+                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter
+                    Return True
+            End Select
+            Return MyBase.IsInputKey(keyData)
+        End Function
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            Dim g As Graphics = e.Graphics
+            g.Clear(Me.BackColor)
+
+            Dim lParts() As Long = m_lParts
+            If lParts Is Nothing OrElse lParts.Length = 0 Then Exit Sub
+            Dim iGroups As Integer = lParts.Length
+
+            Dim iPlaces(iGroups - 1) As Integer
+            Dim iAllPlaces As Integer = 0
+            For i As Integer = 0 To iGroups - 1
+                iPlaces(i) = Math.Max(1, CStr(Math.Abs(lParts(i))).Length)
+                iAllPlaces += iPlaces(i)
+            Next
+
+            ' The text of each group and the separator written before it.
+            Dim sGroups(iGroups - 1) As String
+            Dim cSeps(iGroups - 1) As Char
+            SplitText(sGroups, cSeps)
+
+            Dim sScale As Single = ScaleFactor(Me.ClientSize.Height, m_iFontSize, m_iPaddingVertical)
+            Dim padH As Single = m_iPaddingHoriz * sScale
+            Dim padV As Single = m_iPaddingVertical * sScale
+            Dim padSep As Single = m_iPaddingSeparator * sScale
+            Dim sp As Single = m_iSpacing * sScale
+            Dim dh As Single = Me.ClientSize.Height - 2 * padV
+            Dim sepW As Single = SeparatorWidth(dh)
+            Dim fixedW As Single = (iGroups - 1) * (2 * padSep + sepW) + (iAllPlaces - iGroups) * sp
+            Dim dw As Single = DigitWidth(Me.ClientSize.Width - 2 * padH - fixedW, iAllPlaces, dh)
+            If dh < 1 OrElse dw < 1 Then Exit Sub
+
+            ' Any room left over is shared on both sides.
+            Dim x As Single = (Me.ClientSize.Width - (iAllPlaces * dw + fixedW)) / 2
+
+            PrepareGraphics(g)
+            For i As Integer = 0 To iGroups - 1
+                If i > 0 Then
+                    x += padSep
+                    If m_ShowSeparators Then DrawSeparator(g, cSeps(i), New RectangleF(x, padV, sepW, dh), m_oSeparatorColor)
+                    x += sepW + padSep
+                End If
+
+                ' Decimals (after '.') start at the left; other groups are right-aligned.
+                Dim s As String = sGroups(i)
+                If cSeps(i) = "."c Then
+                    If s.Length > iPlaces(i) Then s = s.Substring(0, iPlaces(i))
+                    s = s.PadRight(iPlaces(i))
+                Else
+                    If s.Length > iPlaces(i) Then s = s.Substring(s.Length - iPlaces(i))
+                    s = s.PadLeft(iPlaces(i))
+                End If
+
+                For j As Integer = 0 To iPlaces(i) - 1
+                    If j > 0 Then x += sp
+                    DrawDigit(g, s.Chars(j), New RectangleF(x, padV, dw, dh), m_DigitType, m_oFontDigitFont, Me.ForeColor)
+                    x += dw
+                Next
+            Next
+        End Sub
+
+#End Region
+
+#Region "   Private Functions"
+
+        ''' <summary>
+        ''' Splits the text at ':' and '.' into the groups, from the left; Seps(i) is the separator
+        ''' in front of group i (Nothing when the text has none there). Extra groups are dropped.
+        ''' </summary>
+        Private Sub SplitText(ByVal Groups() As String, ByVal Seps() As Char)
+            Dim sText As String = Me.Text
+            If sText Is Nothing Then sText = ""
+            Dim iGroup As Integer = 0
+            For i As Integer = 0 To Groups.Length - 1
+                Groups(i) = ""
+            Next
+
+            For Each c As Char In sText
+                If c = ":"c OrElse c = "."c Then
+                    iGroup += 1
+                    If iGroup >= Groups.Length Then Exit For
+                    Seps(iGroup) = c
+                Else
+                    Groups(iGroup) &= c
+                End If
+            Next
+        End Sub
+
+#End Region
+
+    End Class
+End Namespace
