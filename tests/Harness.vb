@@ -44,7 +44,7 @@ Friend Module Harness
 
     ''' <summary>
     ''' Starts behind the check if not yet done, then puts back the default options and a new game
-    ''' with every clock stopped, the period clock shown.
+    ''' with every clock stopped.
     ''' </summary>
     Friend Sub ResetAll()
         StartBehindCheck()
@@ -54,7 +54,6 @@ Friend Module Harness
         sb.hShotClockTime.Running = False
         sb.ApplyOptions()
         CallPrivate(sb, "NewGame")
-        If CInt(GetField(sb, "ShowMode")) <> 0 Then sb.GameClockSwitch()
     End Sub
 
     Friend Const TestRegistryName As String = "Tests - Football Scoreboard Pro"

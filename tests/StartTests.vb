@@ -5,7 +5,7 @@ Public Class StartTests
 
     <Test>
     Public Sub BehindTheCheckTheScoreboardShowsAndKeysWork()
-        StartBehindCheck()
+        ResetAll()
         Press(Keys.Y)
         Assert.AreEqual("1", Forms.frmScoreboard.lednScoreHome.Text)
         Assert.AreEqual("1", Forms.frmController.lednScoreHome.Text)
