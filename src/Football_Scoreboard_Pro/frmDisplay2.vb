@@ -36,6 +36,9 @@ Public Class frmDisplay2
                 frmScoreboard.frmScoreboard_KeyDown(sender, e)
         End Select
     End Sub
+    Private Sub frmDisplay2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        frmScoreboard.frmScoreboard_KeyUp(sender, e)
+    End Sub
     Private Sub frmScoreboard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         m_oStretch = New MD.Common.Stretch(Me, Nothing)

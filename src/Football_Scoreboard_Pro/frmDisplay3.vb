@@ -48,6 +48,14 @@ Public Class frmDisplay3
 
     End Sub
 
+    Private Sub frmDisplay3_KeyUp(ByVal sender As Object, _
+                                  ByVal e As System.Windows.Forms.KeyEventArgs) _
+                                  Handles MyBase.KeyUp
+
+        frmScoreboard.frmScoreboard_KeyUp(sender, e)
+
+    End Sub
+
     Private Sub frmScoreboard_Load(ByVal sender As Object, _
                                    ByVal e As System.EventArgs) Handles Me.Load
 

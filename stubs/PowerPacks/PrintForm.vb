@@ -1,5 +1,5 @@
 ' Stand-in for the Visual Basic PowerPacks Printing.PrintForm component: prints an image of a
-' form through a PrintDocument with the given PrinterSettings.
+' form's client area through a PrintDocument with the given PrinterSettings.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 
@@ -10,7 +10,6 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
         Public Enum PrintOption
             ClientAreaOnly
-            FullWindow
         End Enum
 
         Public Property Form As Form
@@ -27,7 +26,7 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         End Sub
 
         Public Sub Print(ByVal PrintForm As Form, ByVal Options As PrintOption)
-            Dim oImage As Bitmap = CaptureForm(PrintForm, Options)
+            Dim oImage As Bitmap = CaptureClientArea(PrintForm)
             Using oDoc As New PrintDocument()
                 If PrinterSettings IsNot Nothing Then oDoc.PrinterSettings = PrinterSettings
                 oDoc.DefaultPageSettings.Landscape = oDoc.PrinterSettings.DefaultPageSettings.Landscape
@@ -47,20 +46,29 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
             oImage.Dispose()
         End Sub
 
-        Private Function CaptureForm(ByVal TheForm As Form, ByVal Options As PrintOption) As Bitmap
-            Dim oWhole As New Bitmap(TheForm.Width, TheForm.Height)
-            TheForm.DrawToBitmap(oWhole, New Rectangle(0, 0, TheForm.Width, TheForm.Height))
-            If Options = PrintOption.FullWindow Then Return oWhole
-
-            ' The client area's offset inside the window, from its border and title bar.
-            Dim oOrigin As Point = TheForm.PointToScreen(Point.Empty)
-            Dim oClient As New Rectangle(oOrigin.X - TheForm.Left, oOrigin.Y - TheForm.Top, TheForm.ClientSize.Width, TheForm.ClientSize.Height)
-            oClient.Intersect(New Rectangle(Point.Empty, oWhole.Size))
-            If oClient.Width <= 0 OrElse oClient.Height <= 0 Then Return oWhole
-            Dim oPart As Bitmap = oWhole.Clone(oClient, oWhole.PixelFormat)
-            oWhole.Dispose()
-            Return oPart
+        ''' <summary>
+        ''' The client area with its controls, each drawn over its parent in z-order (a form's own
+        ''' DrawToBitmap leaves its child controls out under Mono).
+        ''' </summary>
+        Private Function CaptureClientArea(ByVal TheForm As Form) As Bitmap
+            Dim oImage As New Bitmap(Math.Max(1, TheForm.ClientSize.Width), Math.Max(1, TheForm.ClientSize.Height))
+            Using g As Graphics = Graphics.FromImage(oImage)
+                g.Clear(TheForm.BackColor)
+            End Using
+            DrawChildren(TheForm, oImage, Point.Empty)
+            Return oImage
         End Function
+
+        Private Sub DrawChildren(ByVal Parent As Control, ByVal Image As Bitmap, ByVal Origin As Point)
+            For i As Integer = Parent.Controls.Count - 1 To 0 Step -1
+                Dim c As Control = Parent.Controls(i)
+                If c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0 Then
+                    Dim oAt As New Point(Origin.X + c.Left, Origin.Y + c.Top)
+                    c.DrawToBitmap(Image, New Rectangle(oAt, c.Size))
+                    DrawChildren(c, Image, oAt)
+                End If
+            Next
+        End Sub
 
     End Class
 
