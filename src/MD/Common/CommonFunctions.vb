@@ -29,10 +29,8 @@ Namespace MD.Common
         ''' </summary>
         Public Shared Sub SetDigitType(ByVal Container As Control, ByVal DigitType As MD.LED.LEDTypeEnum, Optional ByVal Exclude As Control = Nothing)
             For Each oControl As Control In ControlsInside(Container, Exclude)
-                If TypeOf oControl Is MD.LED.LEDNumber Then
-                    DirectCast(oControl, MD.LED.LEDNumber).DigitType = DigitType
-                ElseIf TypeOf oControl Is MD.LED.LEDTime Then
-                    DirectCast(oControl, MD.LED.LEDTime).DigitType = DigitType
+                If TypeOf oControl Is MD.LED.LEDControl Then
+                    DirectCast(oControl, MD.LED.LEDControl).DigitType = DigitType
                 End If
             Next
         End Sub

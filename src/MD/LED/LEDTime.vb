@@ -4,7 +4,7 @@ Namespace MD.LED
     ''' Parts) with ':' or '.' drawn between them in SeparatorColor.
     ''' </summary>
     Public Class LEDTime
-        Inherits Control
+        Inherits LEDControl
 
         ''' <summary>
         ''' Interpreted: the text is split at ':' and '.' into the digit groups.
@@ -15,12 +15,6 @@ Namespace MD.LED
 
 #Region "   Private Vars"
 
-        Private m_DigitType As LEDTypeEnum = LEDTypeEnum.Segments
-        Private m_oFontDigitFont As Font = Control.DefaultFont
-        Private m_iFontSize As Integer = 0
-        Private m_iPaddingHoriz As Integer = 2
-        Private m_iPaddingVertical As Integer = 2
-        Private m_iSpacing As Integer = 4
         Private m_iPaddingSeparator As Integer = 3
         Private m_lParts() As Long = New Long() {99, 99}
         Private m_ShowSeparators As Boolean = True
@@ -29,85 +23,7 @@ Namespace MD.LED
 
 #End Region
 
-        Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or _
-                     ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
-            Me.TabStop = True
-            Me.BackColor = Color.Black
-            Me.ForeColor = Color.Red
-        End Sub
-
 #Region "   Public Properties"
-
-        Public Property DigitType() As LEDTypeEnum
-            Get
-                Return m_DigitType
-            End Get
-            Set(ByVal value As LEDTypeEnum)
-                m_DigitType = value
-                Invalidate()
-            End Set
-        End Property
-
-        ''' <summary>
-        ''' The font whose family and style draw the digits when DigitType is Font.
-        ''' </summary>
-        Public Property FontDigitFont() As Font
-            Get
-                Return m_oFontDigitFont
-            End Get
-            Set(ByVal value As Font)
-                m_oFontDigitFont = value
-                Invalidate()
-            End Set
-        End Property
-
-        ''' <summary>
-        ''' Digit height in pixels at the designed size (Height - 2 * PaddingVertical); the drawing
-        ''' scales with the present height.
-        ''' </summary>
-        Public Property FontSize() As Integer
-            Get
-                Return m_iFontSize
-            End Get
-            Set(ByVal value As Integer)
-                m_iFontSize = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property PaddingHoriz() As Integer
-            Get
-                Return m_iPaddingHoriz
-            End Get
-            Set(ByVal value As Integer)
-                m_iPaddingHoriz = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property PaddingVertical() As Integer
-            Get
-                Return m_iPaddingVertical
-            End Get
-            Set(ByVal value As Integer)
-                m_iPaddingVertical = value
-                Invalidate()
-            End Set
-        End Property
-
-        ''' <summary>
-        ''' Gap between digits at the designed size.
-        ''' </summary>
-        Public Property Spacing() As Integer
-            Get
-                Return m_iSpacing
-            End Get
-            Set(ByVal value As Integer)
-                m_iSpacing = value
-                Invalidate()
-            End Set
-        End Property
 
         ''' <summary>
         ''' Space on each side of a separator at the designed size.
@@ -169,37 +85,6 @@ Namespace MD.LED
 
 #Region "   Overrides"
 
-        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            MyBase.OnTextChanged(e)
-            Invalidate()
-        End Sub
-
-        Protected Overrides Sub OnForeColorChanged(ByVal e As EventArgs)
-            MyBase.OnForeColorChanged(e)
-            Invalidate()
-        End Sub
-
-        Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
-            MyBase.OnBackColorChanged(e)
-            Invalidate()
-        End Sub
-
-        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-            MyBase.OnMouseDown(e)
-            Me.Focus()
-        End Sub
-
-        ''' <summary>
-        ''' Arrow keys and Enter go to KeyDown instead of moving focus.
-        ''' </summary>
-        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
-            Select Case keyData And Keys.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter
-                    Return True
-            End Select
-            Return MyBase.IsInputKey(keyData)
-        End Function
-
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim g As Graphics = e.Graphics
             g.Clear(Me.BackColor)
@@ -220,11 +105,11 @@ Namespace MD.LED
             Dim cSeps(iGroups - 1) As Char
             SplitText(sGroups, cSeps)
 
-            Dim sScale As Single = ScaleFactor(Me.ClientSize.Height, m_iFontSize, m_iPaddingVertical)
-            Dim padH As Single = m_iPaddingHoriz * sScale
-            Dim padV As Single = m_iPaddingVertical * sScale
+            Dim sScale As Single = ScaleFactor(Me.ClientSize.Height, FontSize, PaddingVertical)
+            Dim padH As Single = PaddingHoriz * sScale
+            Dim padV As Single = PaddingVertical * sScale
             Dim padSep As Single = m_iPaddingSeparator * sScale
-            Dim sp As Single = m_iSpacing * sScale
+            Dim sp As Single = Spacing * sScale
             Dim dh As Single = Me.ClientSize.Height - 2 * padV
             Dim sepW As Single = SeparatorWidth(dh)
             Dim fixedW As Single = (iGroups - 1) * (2 * padSep + sepW) + (iAllPlaces - iGroups) * sp
@@ -254,7 +139,7 @@ Namespace MD.LED
 
                 For j As Integer = 0 To iPlaces(i) - 1
                     If j > 0 Then x += sp
-                    DrawDigit(g, s.Chars(j), New RectangleF(x, padV, dw, dh), m_DigitType, m_oFontDigitFont, Me.ForeColor)
+                    DrawDigit(g, s.Chars(j), New RectangleF(x, padV, dw, dh), DigitType, FontDigitFont, Me.ForeColor)
                     x += dw
                 Next
             Next
