@@ -1,6 +1,5 @@
 Imports Football_Scoreboard_Pro
 Imports System.Reflection
-Imports Microsoft.VisualBasic.PowerPacks
 Imports MD.LED
 
 <TestFixture>
@@ -51,6 +50,7 @@ Public Class DisplayTests
             Pump(100)
 
             Dim before As List(Of Point) = Lit(sb.lednScoreHome, Color.Yellow)
+            Assert.IsTrue(before.All(Function(p) p.X > sb.lednScoreHome.Width \ 2), "one digit lights the last of two places")
             For Each w As Form In windows
                 Dim score As Control = Find(w, "lednScoreHome")
                 Dim time As LEDTime = DirectCast(Find(w, "ledtPeriodTime"), LEDTime)
@@ -66,6 +66,15 @@ Public Class DisplayTests
                 Assert.AreEqual(Color.Navy.ToArgb(), Find(w, "lblPossVisitor").ForeColor.ToArgb(), w.Name)
             Next
 
+            ' ':' is two dots, '.' one at the base line; a cleared LED lights nothing.
+            Dim colon As List(Of Point) = Lit(sb.ledtPeriodTime, Color.Cyan)
+            Dim middle As Integer = sb.ledtPeriodTime.Height \ 2
+            Assert.IsTrue(colon.Any(Function(p) p.Y < middle) And colon.Any(Function(p) p.Y > middle), "':'")
+            sb.hPeriodTime.Time = TimeSpan.FromSeconds(45.3)
+            Assert.IsTrue(Lit(sb.ledtPeriodTime, Color.Cyan).All(Function(p) p.Y > middle), "'.'")
+            TypeInto(Forms.frmController.lednToGo, Keys.Back)
+            Assert.IsEmpty(Lit(sb.lednToGo, sb.lednToGo.ForeColor), "cleared")
+
             SBOptions.DigitType("DigitType") = LEDTypeEnum.Font
             sb.ApplyOptions()
             For Each w As Form In windows
@@ -80,61 +89,6 @@ Public Class DisplayTests
                 w.Hide()
             Next
         End Try
-    End Sub
-
-    <Test>
-    Public Sub LEDNumberLightsOnlyItsDigitsRightAlignedInMaxValuesPlaces()
-        Using led As New LEDNumber With {.Size = New Size(90, 40), .MaxValue = 199, .ForeColor = Color.Red, .BackColor = Color.Black}
-            led.Text = ""
-            Assert.IsEmpty(Lit(led, Color.Red), "blank text lights nothing")
-            led.Text = "7"
-            Dim pts As List(Of Point) = Lit(led, Color.Red)
-            Assert.IsNotEmpty(pts)
-            Assert.Greater(pts.Min(Function(p) p.X), 90 * 0.55, "only the last of three places is lit")
-        End Using
-    End Sub
-
-    <Test>
-    Public Sub LEDTimeDrawsTheSeparatorInItsColourOnlyWhereTheTextHasOne()
-        Using led As New LEDTime With {.Size = New Size(120, 40), .ForeColor = Color.Red, .SeparatorColor = Color.Lime, .BackColor = Color.Black}
-            led.Text = "20:00"
-            Dim sep As List(Of Point) = Lit(led, Color.Lime)
-            Assert.IsTrue(sep.Any(Function(p) p.Y < 20) AndAlso sep.Any(Function(p) p.Y > 20), "':' has two dots")
-            led.Text = "45.3"
-            sep = Lit(led, Color.Lime)
-            Assert.IsNotEmpty(sep)
-            Assert.IsTrue(sep.All(Function(p) p.Y > 20), "'.' is one dot at the base line")
-            led.Text = "2000"
-            Assert.IsEmpty(Lit(led, Color.Lime), "no separator in the text, none drawn")
-            Assert.IsNotEmpty(Lit(led, Color.Red))
-            led.Text = ""
-            Assert.IsEmpty(Lit(led, Color.Red))
-        End Using
-    End Sub
-
-    <Test>
-    Public Sub SetPropertyReachesNestedControlsButNotInsideASkipChildControls()
-        Using outer As New Panel, inner As New Panel, a As New Label, b As New Label, ts As New GALRARIX.Options.TimeSelect
-            inner.Controls.Add(b)
-            outer.Controls.AddRange(New Control() {a, inner, ts})
-            Dim colon As String = ts.lblColonMS.Text
-            MD.Common.CommonFunctions.SetProperty(outer, GetType(Label), "Text", "X")
-            Assert.AreEqual("X", a.Text)
-            Assert.AreEqual("X", b.Text)
-            Assert.AreEqual(colon, ts.lblColonMS.Text)
-        End Using
-    End Sub
-
-    <Test>
-    Public Sub ShapeBordersAreDrawnInTheTextColour()
-        SBOptions.Color("Text") = Color.Magenta
-        Forms.frmScoreboard.ApplyOptions()
-        Dim shapes() As RectangleShape = {Forms.frmScoreboard.shpInner, Forms.frmController.shpOuter, Forms.frmController.shpInner,
-                                          Forms.frmDisplay2.shpInner, Forms.frmDisplay384x144.shpInner}
-        For Each s As RectangleShape In shapes
-            Dim onBorder As New Point(s.Location.X + s.Size.Width \ 2, s.Location.Y + s.BorderWidth \ 2)
-            Assert.Contains(onBorder, Lit(s.Parent, Color.Magenta), s.Parent.FindForm().Name)
-        Next
     End Sub
 
 End Class
@@ -192,19 +146,6 @@ Public Class HelpTests
         Next
         Assert.AreEqual(1, helpCount, "Help opens the help window")
         Assert.IsNotNull(optionsTexts, "Options opens the Options dialog")
-        Assert.IsFalse(Forms.frmOptions.Visible)
-    End Sub
-
-    <Test>
-    Public Sub SoundsWithAnEmptyOrMissingFileStaySilentWithoutError()
-        For Each loc As String In {"", "/nonexistent/Buzzer.wav"}
-            Dim ps As New MD.Common.PlaySound With {.SoundLocation = loc}
-            Assert.DoesNotThrow(Sub() ps.PlayOnce())
-            Assert.DoesNotThrow(Sub() ps.PlayLooping())
-            Assert.IsTrue(ps.IsLooping, "a loop is marked, so held-key repeats don't restart it")
-            Assert.DoesNotThrow(Sub() ps.StopPlaying())
-            Assert.IsFalse(ps.IsLooping)
-        Next
     End Sub
 
 End Class

@@ -108,6 +108,10 @@ Public Class GameTests
         Assert.IsTrue(WaitFor(Function() Not sb.hPeriodTime.Running))
         Assert.AreEqual("0.0|0.0|0.0", Shown("ledtPeriodTime"))
         Assert.IsFalse(buzzer.IsLooping, "buzzer")
+        ' Ticking on at zero stays silent: the buzzer sounds once, at the end.
+        buzzer.PlayLooping()
+        Pump(200)
+        Assert.IsTrue(buzzer.IsLooping, "silent at zero again")
     End Sub
 
     <Test>
@@ -185,6 +189,8 @@ Public Class GameTests
                                                                  Select If(f.Controls.Find(n, True)(0).ForeColor = SBOptions.Color("PossLights"), "1", "0"))
         Press(Keys.Left)
         Assert.AreEqual("111000", lit())
+        Press(Keys.Left)
+        Assert.AreEqual("000000", lit(), "the same arrow again clears it")
         Press(Keys.Right)
         Assert.AreEqual("000111", lit())
         Click(c.lblPossHome)
@@ -200,8 +206,14 @@ Public Class GameTests
         Dim m As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         CallPrivate(c, "OnKeyDown", New KeyEventArgs(Keys.B))
         Assert.IsTrue(buzz.IsLooping)
+        ' A held key repeats KeyDown, and the loop already sounding is not started again: a start
+        ' would load the sound now given.
+        buzz.SoundLocation = Defaults.Sound("Buzzer")
+        CallPrivate(c, "OnKeyDown", New KeyEventArgs(Keys.B))
+        Assert.IsFalse(DirectCast(GetField(buzz, "m_oPlayer"), Media.SoundPlayer).IsLoadCompleted, "restarted on a repeat")
         CallPrivate(c, "OnKeyUp", New KeyEventArgs(Keys.B))
         Assert.IsFalse(buzz.IsLooping)
+        buzz.SoundLocation = ""
         CallPrivate(c.btnBuzzer, "OnMouseDown", m)
         Assert.IsTrue(buzz.IsLooping)
         CallPrivate(c.btnBuzzer, "OnMouseUp", m)

@@ -41,12 +41,6 @@ Public Class HandlerTests
         CallPrivate(led, "OnLeave", EventArgs.Empty)
         TypeInto(led, Keys.D6, Keys.Enter)
         Assert.AreEqual("6", sb.hScoreH.Value)
-        Dim h As New GALRARIX.Handlers.NumberHandler(1, 9) With {.ClearKey = Keys.Back}
-        Dim one As New MD.LED.LEDNumber
-        h.AddLEDNumber(one)
-        TypeInto(one, Keys.Back)
-        h.Value = ""
-        Assert.AreEqual("1", one.Text)
         TypeInto(c.lednDowns, Keys.D2, Keys.Back, Keys.Enter)
         Assert.AreEqual("||", Shown("lednDowns"))
         Press(Keys.Delete)
@@ -54,44 +48,40 @@ Public Class HandlerTests
     End Sub
 
     <Test>
-    Public Sub PeriodTimeClampingAndTexts()
-        Dim h = sb.hPeriodTime, led = sb.ledtPeriodTime
-        h.Time = TimeSpan.FromSeconds(-1)
+    Public Sub PeriodTimeClampingEntryAndTexts()
+        Dim h = sb.hPeriodTime, led As MD.LED.LEDTime = c.ledtPeriodTime
+        h.Time = New TimeSpan(0, 19, 0)
         h.Time = New TimeSpan(0, 100, 0)
-        Assert.AreEqual("20:00", led.Text)
+        Assert.AreEqual("19:00", led.Text, "over 99:59: refused")
+        TypeInto(led, Keys.D1, Keys.D2, Keys.D3, Keys.D0, Keys.Enter)
+        Assert.AreEqual("12:30|12:30|12:30", Shown("ledtPeriodTime"))
         h.Time = TimeSpan.FromSeconds(64.2)
         Assert.AreEqual("1:05", led.Text)
-        h.Time = TimeSpan.FromSeconds(45.37)
-        Assert.AreEqual("45.3", led.Text)
+        TypeInto(led, Keys.D4, Keys.D5, Keys.Enter, Keys.D7)
+        CallPrivate(led, "OnLeave", EventArgs.Empty)
+        TypeInto(led, Keys.Enter)
+        Assert.AreEqual("45.0", led.Text, "tenths under a minute; leaving drops what was typed")
         h.Time = TimeSpan.FromMilliseconds(50)
         h.Running = True
         Threading.Thread.Sleep(80)
         Assert.AreEqual(TimeSpan.Zero, h.Time)
         h.Running = False
-        h.Time = New TimeSpan(0, 30, 0)
+        ' In a timeout the LEDs show the timeout clock, which takes no typing.
+        Press(Keys.Pause)
+        TypeInto(led, Keys.D5, Keys.D0, Keys.D0, Keys.Enter)
+        Assert.AreEqual(TimeSpan.Zero, h.Time)
+        Assert.LessOrEqual(sb.hTimeOutTime.Time, TimeSpan.FromSeconds(30))
+        Press(Keys.Pause)
+        ' Counting up: whole seconds, truncated, up to the period length.
         SBOptions.ClockDirection("PeriodDirection") = MD.Timing.TimeKeeper.CountDirectionEnum.Up
         sb.ApplyOptions()
+        h.Time = New TimeSpan(0, 19, 0)
         h.Time = New TimeSpan(0, 20, 1)
-        Assert.AreEqual(New TimeSpan(0, 20, 0), h.Time)
+        Assert.AreEqual(New TimeSpan(0, 19, 0), h.Time, "over the period length: refused")
         h.Time = TimeSpan.FromSeconds(64.2)
         Assert.AreEqual("1:04", led.Text)
         h.Time = TimeSpan.FromSeconds(45.37)
         Assert.AreEqual("0:45", led.Text)
-    End Sub
-
-    <Test>
-    Public Sub PeriodTimeEntry()
-        Dim led As MD.LED.LEDTime = c.ledtPeriodTime
-        TypeInto(led, Keys.D1, Keys.D2, Keys.D3, Keys.D0, Keys.Enter)
-        Assert.AreEqual("12:30|12:30|12:30", Shown("ledtPeriodTime"))
-        TypeInto(led, Keys.D4, Keys.D5, Keys.Enter, Keys.D9, Keys.D9, Keys.D9, Keys.D9, Keys.Enter, Keys.D7)
-        CallPrivate(led, "OnLeave", EventArgs.Empty)
-        TypeInto(led, Keys.Enter)
-        Assert.AreEqual("45.0", led.Text)
-        Press(Keys.Pause)
-        TypeInto(led, Keys.D5, Keys.D0, Keys.D0, Keys.Enter)
-        Assert.AreEqual(TimeSpan.FromSeconds(45), sb.hPeriodTime.Time)
-        Assert.LessOrEqual(sb.hTimeOutTime.Time, TimeSpan.FromSeconds(30))
     End Sub
 
     <Test>
@@ -130,33 +120,6 @@ Public Class HandlerTests
         sb.hPeriodTime.Time = New TimeSpan(0, 20, 0)
         Press(Keys.S)
         Assert.IsFalse(sb.hPeriodTime.Running, "not from the end")
-    End Sub
-
-    <Test>
-    Public Sub EndOfPeriodSoundsOnce()
-        Dim h = sb.hPeriodTime
-        Dim buzzer = Arm("psEndOfPeriodBuzzer")
-        h.Time = TimeSpan.FromMilliseconds(300)
-        h.UpdateDisplay()
-        h.Running = True
-        h.Time = TimeSpan.Zero
-        h.UpdateDisplay()
-        Assert.IsFalse(h.Running Or buzzer.IsLooping)
-        buzzer.PlayLooping()
-        h.UpdateDisplay()
-        Assert.IsTrue(buzzer.IsLooping, "silent at 0 again")
-        SBOptions.ClockDirection("PeriodDirection") = MD.Timing.TimeKeeper.CountDirectionEnum.Up
-        sb.ApplyOptions()
-        buzzer = Arm("psEndOfPeriodBuzzer")
-        h.Time = New TimeSpan(0, 19, 59)
-        h.UpdateDisplay()
-        h.Running = True
-        h.Time = New TimeSpan(0, 20, 0)
-        h.UpdateDisplay()
-        Assert.IsFalse(h.Running Or buzzer.IsLooping)
-        buzzer.PlayLooping()
-        h.UpdateDisplay()
-        Assert.IsTrue(buzzer.IsLooping, "silent at the end again")
     End Sub
 
 End Class

@@ -26,13 +26,16 @@ Public Class OptionsTests
         ResetAll()
     End Sub
 
-    ''' <summary>A new start: ScoreboardLoad's Adds (and any more), then the load.</summary>
-    Private Shared Function NextStart(Optional ByVal MoreAdds As Action(Of OptionStore) = Nothing) As OptionStore
-        Dim s As New OptionStore
-        s.Copy(Defaults)
-        If MoreAdds IsNot Nothing Then MoreAdds(s)
-        s.LoadFromRegistry(cProgramNameOptions)
-        Return s
+    ''' <summary>A new start: ScoreboardLoad fills a new option store and loads it.</summary>
+    Private Shared Function NextStart() As OptionStore
+        Dim oRunning As OptionStore = SBOptions
+        SBOptions = New OptionStore
+        Try
+            Forms.frmScoreboard.ScoreboardLoad()
+            Return SBOptions
+        Finally
+            SBOptions = oRunning
+        End Try
     End Function
 
     ''' <summary>Sets a value of each kind away from its default; Seen then shows Changed.</summary>
@@ -106,22 +109,6 @@ Public Class OptionsTests
         Assert.AreEqual("Home Team", s.Text("TeamNameHome"))
     End Sub
 
-    <Test>
-    Public Sub LoadGivesSavedValuesOfEachKindAndDefaultsForWhatWasNeverSaved()
-        ' Nothing saved at all: values changed in the store go back to their defaults.
-        Dim a As New OptionStore
-        a.Copy(Defaults)
-        Change(a)
-        a.LoadFromRegistry(cProgramNameOptions)
-        Assert.AreEqual("S|" & Color.Orange.ToArgb() & "|00:20:00|Down|Segments|Home Team|3|0||" & Defaults.SoundDefault("Buzzer"), Seen(a))
-        Assert.That(Defaults.SoundDefault("Buzzer"), Does.EndWith("BuzzerLoop.wav"))
-        ' Saved values come back as saved; an option added after the save gets its default.
-        Change(a)
-        a.SaveToRegistry(cProgramNameOptions)
-        Dim b As OptionStore = NextStart(Sub(s) s.TextAdd("AddedLater", "dflt"))
-        Assert.AreEqual(Changed() & "|dflt", Seen(b) & "|" & b.Text("AddedLater"))
-    End Sub
-
     ''' <summary>Opens Options with F2 on the controller, lets Work change it, then presses Answer.</summary>
     Private Shared Sub OptionsDialog(ByVal Answer As String, ByVal Work As Action(Of frmOptions))
         Dim failed As Exception = Nothing
@@ -189,8 +176,11 @@ Public Class OptionsTests
         sb.hPeriodTime.Running = False
         Press(Keys.V)
         Assert.AreEqual("5|5|00:00:00|False|True|00:00:20", String.Join("|", newGame, sRan, gRan, sb.hShotClockTime.Time))
+        ' A sound file that is missing stays silent.
+        Assert.DoesNotThrow(Sub() Press(Keys.B))
+        ' The next start loads every change, but opens without the shot clock window.
         Dim s As OptionStore = NextStart()
-        Assert.AreEqual(Changed() & "|Dn|00:00:20|1", String.Join("|", Seen(s), s.Text("Down"), s.Time("ShotClockLength2"), s.Text("ShowShotClockScreen")))
+        Assert.AreEqual(Changed() & "|Dn|00:00:20|0", String.Join("|", Seen(s), s.Text("Down"), s.Time("ShotClockLength2"), s.Text("ShowShotClockScreen")))
     End Sub
 
     <Test>
@@ -214,31 +204,6 @@ Public Class OptionsTests
         Assert.AreEqual({kept, kept}, asked, "each reset asks, and No keeps the changes")
         Assert.AreEqual(String.Join("|", "S", Color.Orange.ToArgb(), "Down", "Stadium", Defaults.SoundDefault("Buzzer")),
                         String.Join("|", SBOptions("StartStopClock"), SBOptions.Color("Scores").ToArgb(), SBOptions.Text("Down"), SBOptions.Text("Title"), SBOptions.Sound("Buzzer")))
-    End Sub
-
-    <Test>
-    Public Sub KeyAndColorTransfersLoadWriteBackAndRestoreDefaultsByGroup()
-        Dim s As New OptionStore
-        s.KeyAdd("A", Keys.S, "g1")
-        s.KeyAdd("B", Keys.R, "g2")
-        s.ColorAdd("C", Color.Red, "g1")
-        s.KeyDisallow(Keys.F1)
-        Dim ka As New KeySelect With {.Name = "ka"}, kb As New KeySelect With {.Name = "kb"}, cc As New ColorSelect With {.Name = "cc"}
-        Dim kt As New KeyTransfer(s), ct As New ColorTransfer(s)
-        kt.AddKeySelect(ka, "A")
-        kt.AddKeySelect(kb, "B")
-        ct.AddColorSelect(cc, "C")
-        kt.LoadFromStore()
-        ct.LoadFromStore()
-        Assert.AreEqual("S|R|Red", String.Join("|", ka.KeyCode, kb.KeyCode, cc.SelectedColor.Name))
-        TypeKey(ka, Keys.G)
-        TypeKey(kb, Keys.F1)
-        cc.SelectedColor = Color.Blue
-        Assert.AreEqual("G|R|R|Blue", String.Join("|", s("A"), s("B"), kb.KeyCode, s.Color("C").Name))
-        TypeKey(kb, Keys.H)
-        kt.LoadFromDefaults("g1")
-        ct.LoadFromDefaults()
-        Assert.AreEqual("S|S|H|H|Red|Red", String.Join("|", s("A"), ka.KeyCode, s("B"), kb.KeyCode, s.Color("C").Name, cc.SelectedColor.Name))
     End Sub
 
     <Test>

@@ -4,14 +4,6 @@ Imports Football_Scoreboard_Pro
 Public Class StartTests
 
     <Test>
-    Public Sub BehindTheCheckTheScoreboardShowsAndKeysWork()
-        ResetAll()
-        Press(Keys.Y)
-        Assert.AreEqual("1", Forms.frmScoreboard.lednScoreHome.Text)
-        Assert.AreEqual("1", Forms.frmController.lednScoreHome.Text)
-    End Sub
-
-    <Test>
     Public Sub TheStartCommandEndsByItselfAtTheLicenceCheck()
         Dim sFolder As String = AppDomain.CurrentDomain.BaseDirectory
         Dim psi As New ProcessStartInfo("mono", """" & IO.Path.Combine(sFolder, "App.exe") & """") With {

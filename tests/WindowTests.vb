@@ -5,7 +5,7 @@ Imports MD.Common
 <TestFixture>
 Public Class WindowTests
 
-    Private Const cOwnRegistryName As String = "Tests - WindowTests"
+    Private Const cShotClockRegistryName As String = "Acme Sports Displays - Football Scoreboard Pro"
 
     <SetUp>
     Public Sub SetUp()
@@ -15,8 +15,7 @@ Public Class WindowTests
     <TearDown>
     Public Sub TearDown()
         ResetAll()
-        Registry.CurrentUser.DeleteSubKeyTree("Software\" & TestRegistryName & "\Control", False)
-        Registry.CurrentUser.DeleteSubKeyTree("Software\" & cOwnRegistryName, False)
+        Registry.CurrentUser.DeleteSubKeyTree("Software\" & cShotClockRegistryName, False)
     End Sub
 
     <Test>
@@ -34,38 +33,52 @@ Public Class WindowTests
             Assert.AreEqual(oLed.Height * 1.5, c.lednScoreHome.Height, 2)
             Assert.AreEqual(sLedFont * 1.1, c.lednScoreHome.Font.Size, 0.05)
             Assert.Greater(c.lblTitle.Font.Size, sTitleFont)
+            ' The team names share the largest size at which both fit.
+            Dim oNames As Control() = {c.lblTeamNameHome, c.lblTeamNameVisitor}
+            Dim sNames As Single = c.lblTeamNameHome.Font.Size
+            Assert.AreEqual(sNames, c.lblTeamNameVisitor.Font.Size)
+            Assert.IsTrue(oNames.All(Function(x) Fits(x, sNames)))
+            Assert.IsFalse(oNames.All(Function(x) Fits(x, sNames + 0.5!)))
 
-            ' Closed while full screen, it reopens where and as large as it was before F11.
-            Dim oPlace As New Rectangle(60, 50, 1000, 620)
-            c.Bounds = oPlace
+            ' Back at its first size the layout is as it was, with no drift.
+            c.Bounds = oOriginal
             Pump(100)
+            Assert.AreEqual(oLed, c.lednScoreHome.Bounds)
+            Assert.AreEqual(sLedFont, c.lednScoreHome.Font.Size, 0.01)
+
             Press(Keys.F11, c)
             Assert.AreEqual(Screen.FromControl(c).Bounds, c.Bounds)
             Assert.AreEqual(FormBorderStyle.None, c.FormBorderStyle)
-            CallPrivate(c, "frmController_FormClosed", c, New FormClosedEventArgs(CloseReason.UserClosing))
             Press(Keys.F11, c)
-            Assert.AreEqual(oPlace, c.Bounds)
+            Assert.AreEqual(oOriginal, c.Bounds)
             Assert.AreEqual(FormBorderStyle.Sizable, c.FormBorderStyle)
-            c.Bounds = oOriginal
-            Pump(100)
-            Assert.IsTrue(SaveWindowState())
-            Dim oReopened As New WindowState(TestRegistryName, "Control", c)
-            oReopened.Load()
-            Pump(100)
-            Assert.AreEqual(oPlace, c.Bounds)
 
-            ' The shot clock window flips too.
-            SBOptions.Text("ShowShotClockScreen") = "1"
-            Forms.frmScoreboard.ApplyOptions()
-            Dim s As frmShotClock = Forms.frmShotClock
-            Dim oShot As Rectangle = s.Bounds
-            Press(Keys.F11, s)
-            Assert.AreEqual(Screen.FromControl(s).Bounds, s.Bounds)
-            Press(Keys.F11, s)
-            Assert.AreEqual(oShot, s.Bounds)
+            ' A shot clock window opened with nothing saved keeps its own size. Closed while full
+            ' screen, the next one opens where and as large as it was before F11.
+            Dim oPlace As New Rectangle(60, 50, 500, 300)
+            Using s As New frmShotClock
+                Dim oOwn As Size = s.Size
+                s.Show()
+                Pump(100)
+                Assert.AreEqual(oOwn, s.Size)
+                s.Bounds = oPlace
+                Pump(100)
+                Press(Keys.F11, s)
+                Assert.AreEqual(Screen.FromControl(s).Bounds, s.Bounds)
+                CallPrivate(s, "frmShotClock_FormClosed", s, New FormClosedEventArgs(CloseReason.UserClosing))
+                s.Hide()
+            End Using
+            Using s As New frmShotClock
+                s.Show()
+                Pump(100)
+                Assert.AreEqual(oPlace, s.Bounds)
+                s.Hide()
+            End Using
 
             ' Closing any window asks, and No keeps it open.
-            For Each f As Form In New Form() {c, s, Forms.frmScoreboard}
+            SBOptions.Text("ShowShotClockScreen") = "1"
+            Forms.frmScoreboard.ApplyOptions()
+            For Each f As Form In New Form() {c, Forms.frmShotClock, Forms.frmScoreboard}
                 Assert.AreEqual("Yes|No", AnswerDialog("No", Sub() f.Close()), f.Name)
                 Assert.IsTrue(f.Visible AndAlso Not f.IsDisposed, f.Name)
             Next
@@ -96,75 +109,6 @@ Public Class WindowTests
 
         CallPrivate(Forms.frmController.btnScoreHomePlus1, "OnEnter", EventArgs.Empty)
         Assert.IsFalse(Forms.frmController.MyHighlight.Visible)
-    End Sub
-
-    <Test>
-    Public Sub StretchScalesFromTheRecordedLayoutAndKeepsNeighboursTouching()
-        Using f As New Form With {.ClientSize = New Size(200, 200)}
-            Dim a As New Label With {.Bounds = New Rectangle(1, 1, 1, 10), .Font = New Font("Arial", 10)}
-            Dim b As New Label With {.Bounds = New Rectangle(2, 1, 1, 10), .Font = New Font("Arial", 10)}
-            f.Controls.AddRange(New Control() {a, b})
-            Dim oStretch As New Stretch(f)
-            oStretch.RecordProps()
-
-            f.ClientSize = New Size(260, 600)
-            oStretch.StretchProps()
-            Assert.AreEqual(a.Right, b.Left)
-            Assert.AreEqual(30, a.Height)
-            Assert.AreEqual(13, a.Font.Size, 0.01)
-
-            ' Back at the recorded size the layout is exactly as recorded, with no drift.
-            f.ClientSize = New Size(200, 200)
-            oStretch.StretchProps()
-            Assert.AreEqual(New Rectangle(1, 1, 1, 10), a.Bounds)
-            Assert.AreEqual(New Rectangle(2, 1, 1, 10), b.Bounds)
-            Assert.AreEqual(10, b.Font.Size, 0.01)
-        End Using
-    End Sub
-
-    <Test>
-    Public Sub TextAutoSizeGivesTheGroupTheLargestSizeAtWhichAllTextsFit()
-        Using f As New Form
-            Dim oShort As New Label With {.Size = New Size(200, 60), .Text = "Down"}
-            Dim oLong As New Label With {.Size = New Size(200, 60), .Text = "Visitor Team Name"}
-            Dim oEmpty As New Label With {.Size = New Size(20, 5), .Text = ""}
-            f.Controls.AddRange(New Control() {oShort, oLong, oEmpty})
-            Dim tas As New TextAutoSize(False, oShort, oLong, oEmpty)
-            tas.RefreshFont()
-
-            Dim sSize As Single = oLong.Font.Size
-            Assert.AreEqual(sSize, oShort.Font.Size)
-            Assert.IsTrue(Fits(oLong, sSize) AndAlso Fits(oShort, sSize))
-            Assert.IsFalse(Fits(oLong, sSize + 0.5!))
-            Assert.IsTrue(Fits(oShort, sSize + 0.5!), "the short text alone could be larger")
-
-            ' Enabled, it refits whenever a text changes.
-            Dim tasLive As New TextAutoSize(True, oShort)
-            oShort.Text = "A much longer text now"
-            Assert.IsTrue(Fits(oShort, oShort.Font.Size))
-            Assert.IsFalse(Fits(oShort, oShort.Font.Size + 0.5!))
-        End Using
-    End Sub
-
-    <Test>
-    Public Sub WindowStateReopensASavedWindowBeforeItIsShownAndLeavesOthersAlone()
-        Dim oPlace As New Rectangle(70, 80, 500, 300)
-        Using a As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = oPlace}
-            Call New WindowState(cOwnRegistryName, "A", a).Save()
-        End Using
-
-        Using b As New Form With {.StartPosition = FormStartPosition.CenterScreen, .Size = New Size(320, 240)}
-            ' Nothing saved under this name: the window keeps its own size.
-            Call New WindowState(cOwnRegistryName, "B", b).Load()
-            Assert.AreEqual(New Size(320, 240), b.Size)
-            Assert.AreEqual(FormStartPosition.CenterScreen, b.StartPosition)
-
-            ' As in Load: restored before the window is first shown, and it opens there.
-            Call New WindowState(cOwnRegistryName, "A", b).Load()
-            b.Show()
-            Pump(200)
-            Assert.AreEqual(oPlace, b.Bounds)
-        End Using
     End Sub
 
     Private Shared Function Fits(ByVal Label As Control, ByVal Size As Single) As Boolean

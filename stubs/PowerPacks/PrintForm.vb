@@ -12,18 +12,21 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
             ClientAreaOnly
         End Enum
 
+        Public Sub New(ByVal Container As IContainer)
+            Container.Add(Me)
+        End Sub
+
+#Region "   Public Properties"
+
         Public Property Form As Form
         Public Property PrintAction As PrintAction = PrintAction.PrintToPrinter
         Public Property PrinterSettings As PrinterSettings
         Public Property DocumentName As String = "document"
         Public Property PrintFileName As String
 
-        Public Sub New()
-        End Sub
+#End Region
 
-        Public Sub New(ByVal Container As IContainer)
-            Container.Add(Me)
-        End Sub
+#Region "   Public Methods"
 
         Public Sub Print(ByVal PrintForm As Form, ByVal Options As PrintOption)
             Dim oImage As Bitmap = CaptureClientArea(PrintForm)
@@ -31,20 +34,20 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
                 If PrinterSettings IsNot Nothing Then oDoc.PrinterSettings = PrinterSettings
                 oDoc.DefaultPageSettings.Landscape = oDoc.PrinterSettings.DefaultPageSettings.Landscape
                 oDoc.DocumentName = DocumentName
-                If PrintAction = PrintAction.PrintToFile Then
-                    oDoc.PrinterSettings.PrintToFile = True
-                    oDoc.PrinterSettings.PrintFileName = PrintFileName
-                End If
                 AddHandler oDoc.PrintPage, Sub(sender As Object, e As PrintPageEventArgs)
                                                ' Shrunk to fit the margins when the image is larger, never enlarged.
-                                               Dim r As Rectangle = e.MarginBounds
-                                               Dim f As Single = Math.Min(1.0!, Math.Min(r.Width / CSng(oImage.Width), r.Height / CSng(oImage.Height)))
-                                               e.Graphics.DrawImage(oImage, r.X, r.Y, oImage.Width * f, oImage.Height * f)
+                                               Dim oMargins As Rectangle = e.MarginBounds
+                                               Dim sngScale As Single = Math.Min(1.0!, Math.Min(oMargins.Width / CSng(oImage.Width), oMargins.Height / CSng(oImage.Height)))
+                                               e.Graphics.DrawImage(oImage, oMargins.X, oMargins.Y, oImage.Width * sngScale, oImage.Height * sngScale)
                                            End Sub
                 oDoc.Print()
             End Using
             oImage.Dispose()
         End Sub
+
+#End Region
+
+#Region "   Private Methods"
 
         ''' <summary>
         ''' The client area with its controls, each drawn over its parent in z-order (a form's own
@@ -52,23 +55,25 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         ''' </summary>
         Private Function CaptureClientArea(ByVal TheForm As Form) As Bitmap
             Dim oImage As New Bitmap(Math.Max(1, TheForm.ClientSize.Width), Math.Max(1, TheForm.ClientSize.Height))
-            Using g As Graphics = Graphics.FromImage(oImage)
-                g.Clear(TheForm.BackColor)
+            Using oGraphics As Graphics = Graphics.FromImage(oImage)
+                oGraphics.Clear(TheForm.BackColor)
             End Using
             DrawChildren(TheForm, oImage, Point.Empty)
             Return oImage
         End Function
 
         Private Sub DrawChildren(ByVal Parent As Control, ByVal Image As Bitmap, ByVal Origin As Point)
-            For i As Integer = Parent.Controls.Count - 1 To 0 Step -1
-                Dim c As Control = Parent.Controls(i)
-                If c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0 Then
-                    Dim oAt As New Point(Origin.X + c.Left, Origin.Y + c.Top)
-                    c.DrawToBitmap(Image, New Rectangle(oAt, c.Size))
-                    DrawChildren(c, Image, oAt)
+            For lIndex As Integer = Parent.Controls.Count - 1 To 0 Step -1
+                Dim oControl As Control = Parent.Controls(lIndex)
+                If oControl.Visible AndAlso oControl.Width > 0 AndAlso oControl.Height > 0 Then
+                    Dim oAt As New Point(Origin.X + oControl.Left, Origin.Y + oControl.Top)
+                    oControl.DrawToBitmap(Image, New Rectangle(oAt, oControl.Size))
+                    DrawChildren(oControl, Image, oAt)
                 End If
             Next
         End Sub
+
+#End Region
 
     End Class
 

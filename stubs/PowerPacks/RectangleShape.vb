@@ -7,42 +7,54 @@ Namespace Microsoft.VisualBasic.PowerPacks
     Public Class RectangleShape
         Inherits Shape
 
-        Private m_iCornerRadius As Integer
+#Region "   Private Vars"
+
+        Private m_lCornerRadius As Integer
+
+#End Region
+
+#Region "   Public Properties"
 
         Public Property CornerRadius As Integer
             Get
-                Return m_iCornerRadius
+                Return m_lCornerRadius
             End Get
             Set(ByVal value As Integer)
-                m_iCornerRadius = value
+                m_lCornerRadius = value
                 Invalidate()
             End Set
         End Property
 
-        Friend Overrides Sub Draw(ByVal g As Graphics)
+#End Region
+
+#Region "   Overrides"
+
+        Friend Overrides Sub Draw(ByVal Canvas As Graphics)
             If BorderWidth <= 0 Then Exit Sub
             ' The border lies inside the bounds, as the real shape draws it.
-            Dim half As Single = BorderWidth / 2.0!
-            Dim r As New RectangleF(Location.X + half, Location.Y + half, Size.Width - BorderWidth, Size.Height - BorderWidth)
-            If r.Width <= 0 OrElse r.Height <= 0 Then Exit Sub
+            Dim sngHalf As Single = BorderWidth / 2.0!
+            Dim oBorder As New RectangleF(Location.X + sngHalf, Location.Y + sngHalf, Size.Width - BorderWidth, Size.Height - BorderWidth)
+            If oBorder.Width <= 0 OrElse oBorder.Height <= 0 Then Exit Sub
 
             Using oPen As New Pen(BorderColor, BorderWidth)
-                If m_iCornerRadius <= 0 Then
-                    g.DrawRectangle(oPen, r.X, r.Y, r.Width, r.Height)
+                If m_lCornerRadius <= 0 Then
+                    Canvas.DrawRectangle(oPen, oBorder.X, oBorder.Y, oBorder.Width, oBorder.Height)
                 Else
-                    Dim d As Single = Math.Min(m_iCornerRadius * 2, Math.Min(r.Width, r.Height))
+                    Dim sngDiameter As Single = Math.Min(m_lCornerRadius * 2, Math.Min(oBorder.Width, oBorder.Height))
                     Using oPath As New GraphicsPath()
-                        oPath.AddArc(r.X, r.Y, d, d, 180, 90)
-                        oPath.AddArc(r.Right - d, r.Y, d, d, 270, 90)
-                        oPath.AddArc(r.Right - d, r.Bottom - d, d, d, 0, 90)
-                        oPath.AddArc(r.X, r.Bottom - d, d, d, 90, 90)
+                        oPath.AddArc(oBorder.X, oBorder.Y, sngDiameter, sngDiameter, 180, 90)
+                        oPath.AddArc(oBorder.Right - sngDiameter, oBorder.Y, sngDiameter, sngDiameter, 270, 90)
+                        oPath.AddArc(oBorder.Right - sngDiameter, oBorder.Bottom - sngDiameter, sngDiameter, sngDiameter, 0, 90)
+                        oPath.AddArc(oBorder.X, oBorder.Bottom - sngDiameter, sngDiameter, sngDiameter, 90, 90)
                         oPath.CloseFigure()
-                        g.SmoothingMode = SmoothingMode.AntiAlias
-                        g.DrawPath(oPen, oPath)
+                        Canvas.SmoothingMode = SmoothingMode.AntiAlias
+                        Canvas.DrawPath(oPen, oPath)
                     End Using
                 End If
             End Using
         End Sub
+
+#End Region
 
     End Class
 

@@ -7,14 +7,23 @@ Namespace Microsoft.VisualBasic.PowerPacks
     Public MustInherit Class Shape
         Inherits Component
 
+#Region "   Public Events"
+
+        Public Event Enter As EventHandler
+        Public Event PreviewKeyDown As PreviewKeyDownEventHandler
+
+#End Region
+
+#Region "   Private Vars"
+
         Private m_oLocation As Point
         Private m_oSize As Size
         Private m_oBorderColor As Color = SystemColors.ControlText
-        Private m_iBorderWidth As Integer = 1
+        Private m_lBorderWidth As Integer = 1
 
-        Public Event Click As EventHandler
-        Public Event Enter As EventHandler
-        Public Event PreviewKeyDown As PreviewKeyDownEventHandler
+#End Region
+
+#Region "   Public Properties"
 
         Public Property Name As String
 
@@ -54,10 +63,10 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Public Property BorderWidth As Integer
             Get
-                Return m_iBorderWidth
+                Return m_lBorderWidth
             End Get
             Set(ByVal value As Integer)
-                m_iBorderWidth = value
+                m_lBorderWidth = value
                 Invalidate()
             End Set
         End Property
@@ -68,15 +77,19 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Get
         End Property
 
+#End Region
+
+#Region "   Protected Methods"
+
         Protected Sub Invalidate()
             If Parent IsNot Nothing Then Parent.Invalidate()
         End Sub
 
-        Friend MustOverride Sub Draw(ByVal g As Graphics)
+#End Region
 
-        Friend Sub RaiseClick()
-            RaiseEvent Click(Me, EventArgs.Empty)
-        End Sub
+#Region "   Friend Methods"
+
+        Friend MustOverride Sub Draw(ByVal Canvas As Graphics)
 
         Friend Sub RaiseEnter()
             RaiseEvent Enter(Me, EventArgs.Empty)
@@ -85,6 +98,8 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Friend Sub RaisePreviewKeyDown(ByVal e As PreviewKeyDownEventArgs)
             RaiseEvent PreviewKeyDown(Me, e)
         End Sub
+
+#End Region
 
     End Class
 

@@ -10,15 +10,25 @@ Namespace MD.Registration
             ContinueUnregistered
         End Enum
 
+#Region "   Private Vars"
+
         Private m_sProgramName As String
+
+#End Region
+
+        Public Sub New(ByVal ProgramName As String, ByVal ProgramCode As Integer, ByVal Version As String, ByVal Text As String)
+            m_sProgramName = ProgramName
+        End Sub
+
+#Region "   Public Properties"
 
         Public Property Icon As Icon
 
         Public ReadOnly Property UnlicensedNoticeContainers As New List(Of Control)
 
-        Public Sub New(ByVal ProgramName As String, ByVal ProgramCode As Integer, ByVal Version As String, ByVal Text As String)
-            m_sProgramName = ProgramName
-        End Sub
+#End Region
+
+#Region "   Public Methods"
 
         Public Sub AddLowerProgramCode(ByVal ProgramCode As Integer)
         End Sub
@@ -39,9 +49,15 @@ Namespace MD.Registration
             Return False
         End Function
 
+#End Region
+
+#Region "   Private Methods"
+
         Private Sub NotRegistered()
             Console.Error.WriteLine(m_sProgramName & ": this copy is not registered.")
         End Sub
+
+#End Region
 
     End Class
 

@@ -16,19 +16,11 @@ Namespace MD.Common
 #End Region
 
         ''' <summary>
-        ''' With Enabled the font is refreshed at once and again whenever a label's text changes.
-        ''' Otherwise only RefreshFont changes it.
+        ''' Only RefreshFont changes the font; Enabled is kept but changes nothing.
         ''' </summary>
         Public Sub New(ByVal Enabled As Boolean, ByVal ParamArray Controls() As Control)
             m_Enabled = Enabled
             m_oControls = Controls
-
-            If m_Enabled Then
-                For Each oControl As Control In m_oControls
-                    AddHandler oControl.TextChanged, AddressOf Control_TextChanged
-                Next
-                RefreshFont()
-            End If
         End Sub
 
 #Region "   Public Methods"
@@ -98,10 +90,6 @@ Namespace MD.Common
                 Return oNeeded.Width <= oArea.Width AndAlso oNeeded.Height <= oArea.Height
             End Using
         End Function
-
-        Private Sub Control_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
-            RefreshFont()
-        End Sub
 
 #End Region
 

@@ -10,10 +10,10 @@ Namespace MD.LED
 
         Private m_DigitType As LEDTypeEnum = LEDTypeEnum.Segments
         Private m_oFontDigitFont As Font = Control.DefaultFont
-        Private m_iFontSize As Integer = 0
-        Private m_iPaddingHoriz As Integer = 2
-        Private m_iPaddingVertical As Integer = 2
-        Private m_iSpacing As Integer = 4
+        Private m_lFontSize As Integer = 0
+        Private m_lPaddingHoriz As Integer = 2
+        Private m_lPaddingVertical As Integer = 2
+        Private m_lSpacing As Integer = 4
 
 #End Region
 
@@ -56,30 +56,30 @@ Namespace MD.LED
         ''' </summary>
         Public Property FontSize() As Integer
             Get
-                Return m_iFontSize
+                Return m_lFontSize
             End Get
             Set(ByVal value As Integer)
-                m_iFontSize = value
+                m_lFontSize = value
                 Invalidate()
             End Set
         End Property
 
         Public Property PaddingHoriz() As Integer
             Get
-                Return m_iPaddingHoriz
+                Return m_lPaddingHoriz
             End Get
             Set(ByVal value As Integer)
-                m_iPaddingHoriz = value
+                m_lPaddingHoriz = value
                 Invalidate()
             End Set
         End Property
 
         Public Property PaddingVertical() As Integer
             Get
-                Return m_iPaddingVertical
+                Return m_lPaddingVertical
             End Get
             Set(ByVal value As Integer)
-                m_iPaddingVertical = value
+                m_lPaddingVertical = value
                 Invalidate()
             End Set
         End Property
@@ -89,10 +89,10 @@ Namespace MD.LED
         ''' </summary>
         Public Property Spacing() As Integer
             Get
-                Return m_iSpacing
+                Return m_lSpacing
             End Get
             Set(ByVal value As Integer)
-                m_iSpacing = value
+                m_lSpacing = value
                 Invalidate()
             End Set
         End Property

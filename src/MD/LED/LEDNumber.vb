@@ -21,30 +21,30 @@ Namespace MD.LED
         End Property
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            Dim g As Graphics = e.Graphics
-            g.Clear(Me.BackColor)
+            Dim oGraphics As Graphics = e.Graphics
+            oGraphics.Clear(Me.BackColor)
 
-            Dim iPlaces As Integer = Math.Max(1, CStr(Math.Abs(m_lMaxValue)).Length)
+            Dim lPlaces As Integer = Math.Max(1, CStr(Math.Abs(m_lMaxValue)).Length)
             Dim sText As String = Me.Text
             If sText Is Nothing Then sText = ""
-            If sText.Length > iPlaces Then sText = sText.Substring(sText.Length - iPlaces)
-            sText = sText.PadLeft(iPlaces)
+            If sText.Length > lPlaces Then sText = sText.Substring(sText.Length - lPlaces)
+            sText = sText.PadLeft(lPlaces)
 
-            Dim sScale As Single = ScaleFactor(Me.ClientSize.Height, FontSize, PaddingVertical)
-            Dim padH As Single = PaddingHoriz * sScale
-            Dim padV As Single = PaddingVertical * sScale
-            Dim sp As Single = Spacing * sScale
-            Dim dh As Single = Me.ClientSize.Height - 2 * padV
-            Dim dw As Single = DigitWidth(Me.ClientSize.Width - 2 * padH - (iPlaces - 1) * sp, iPlaces, dh)
-            If dh < 1 OrElse dw < 1 Then Exit Sub
+            Dim sngScale As Single = ScaleFactor(Me.ClientSize.Height, FontSize, PaddingVertical)
+            Dim sngPadHoriz As Single = PaddingHoriz * sngScale
+            Dim sngPadVertical As Single = PaddingVertical * sngScale
+            Dim sngSpacing As Single = Spacing * sngScale
+            Dim sngDigitHeight As Single = Me.ClientSize.Height - 2 * sngPadVertical
+            Dim sngDigitWidth As Single = DigitWidth(Me.ClientSize.Width - 2 * sngPadHoriz - (lPlaces - 1) * sngSpacing, lPlaces, sngDigitHeight)
+            If sngDigitHeight < 1 OrElse sngDigitWidth < 1 Then Exit Sub
 
             ' Any room left over is shared on both sides.
-            Dim x As Single = (Me.ClientSize.Width - (iPlaces * dw + (iPlaces - 1) * sp)) / 2
+            Dim sngX As Single = (Me.ClientSize.Width - (lPlaces * sngDigitWidth + (lPlaces - 1) * sngSpacing)) / 2
 
-            PrepareGraphics(g)
-            For i As Integer = 0 To iPlaces - 1
-                DrawDigit(g, sText.Chars(i), New RectangleF(x, padV, dw, dh), DigitType, FontDigitFont, Me.ForeColor)
-                x += dw + sp
+            PrepareGraphics(oGraphics)
+            For lIndex As Integer = 0 To lPlaces - 1
+                DrawDigit(oGraphics, sText.Chars(lIndex), New RectangleF(sngX, sngPadVertical, sngDigitWidth, sngDigitHeight), DigitType, FontDigitFont, Me.ForeColor)
+                sngX += sngDigitWidth + sngSpacing
             Next
         End Sub
 

@@ -15,7 +15,7 @@ Namespace MD.LED
 
 #Region "   Private Vars"
 
-        Private m_iPaddingSeparator As Integer = 3
+        Private m_lPaddingSeparator As Integer = 3
         Private m_lParts() As Long = New Long() {99, 99}
         Private m_ShowSeparators As Boolean = True
         Private m_oSeparatorColor As Color = Color.White
@@ -30,10 +30,10 @@ Namespace MD.LED
         ''' </summary>
         Public Property PaddingSeparator() As Integer
             Get
-                Return m_iPaddingSeparator
+                Return m_lPaddingSeparator
             End Get
             Set(ByVal value As Integer)
-                m_iPaddingSeparator = value
+                m_lPaddingSeparator = value
                 Invalidate()
             End Set
         End Property
@@ -86,61 +86,61 @@ Namespace MD.LED
 #Region "   Overrides"
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            Dim g As Graphics = e.Graphics
-            g.Clear(Me.BackColor)
+            Dim oGraphics As Graphics = e.Graphics
+            oGraphics.Clear(Me.BackColor)
 
             Dim lParts() As Long = m_lParts
             If lParts Is Nothing OrElse lParts.Length = 0 Then Exit Sub
-            Dim iGroups As Integer = lParts.Length
+            Dim lGroups As Integer = lParts.Length
 
-            Dim iPlaces(iGroups - 1) As Integer
-            Dim iAllPlaces As Integer = 0
-            For i As Integer = 0 To iGroups - 1
-                iPlaces(i) = Math.Max(1, CStr(Math.Abs(lParts(i))).Length)
-                iAllPlaces += iPlaces(i)
+            Dim lPlaces(lGroups - 1) As Integer
+            Dim lAllPlaces As Integer = 0
+            For lGroup As Integer = 0 To lGroups - 1
+                lPlaces(lGroup) = Math.Max(1, CStr(Math.Abs(lParts(lGroup))).Length)
+                lAllPlaces += lPlaces(lGroup)
             Next
 
             ' The text of each group and the separator written before it.
-            Dim sGroups(iGroups - 1) As String
-            Dim cSeps(iGroups - 1) As Char
-            SplitText(sGroups, cSeps)
+            Dim sGroups(lGroups - 1) As String
+            Dim sSeps(lGroups - 1) As Char
+            SplitText(sGroups, sSeps)
 
-            Dim sScale As Single = ScaleFactor(Me.ClientSize.Height, FontSize, PaddingVertical)
-            Dim padH As Single = PaddingHoriz * sScale
-            Dim padV As Single = PaddingVertical * sScale
-            Dim padSep As Single = m_iPaddingSeparator * sScale
-            Dim sp As Single = Spacing * sScale
-            Dim dh As Single = Me.ClientSize.Height - 2 * padV
-            Dim sepW As Single = SeparatorWidth(dh)
-            Dim fixedW As Single = (iGroups - 1) * (2 * padSep + sepW) + (iAllPlaces - iGroups) * sp
-            Dim dw As Single = DigitWidth(Me.ClientSize.Width - 2 * padH - fixedW, iAllPlaces, dh)
-            If dh < 1 OrElse dw < 1 Then Exit Sub
+            Dim sngScale As Single = ScaleFactor(Me.ClientSize.Height, FontSize, PaddingVertical)
+            Dim sngPadHoriz As Single = PaddingHoriz * sngScale
+            Dim sngPadVertical As Single = PaddingVertical * sngScale
+            Dim sngPadSeparator As Single = m_lPaddingSeparator * sngScale
+            Dim sngSpacing As Single = Spacing * sngScale
+            Dim sngDigitHeight As Single = Me.ClientSize.Height - 2 * sngPadVertical
+            Dim sngSeparatorWidth As Single = SeparatorWidth(sngDigitHeight)
+            Dim sngFixedWidth As Single = (lGroups - 1) * (2 * sngPadSeparator + sngSeparatorWidth) + (lAllPlaces - lGroups) * sngSpacing
+            Dim sngDigitWidth As Single = DigitWidth(Me.ClientSize.Width - 2 * sngPadHoriz - sngFixedWidth, lAllPlaces, sngDigitHeight)
+            If sngDigitHeight < 1 OrElse sngDigitWidth < 1 Then Exit Sub
 
             ' Any room left over is shared on both sides.
-            Dim x As Single = (Me.ClientSize.Width - (iAllPlaces * dw + fixedW)) / 2
+            Dim sngX As Single = (Me.ClientSize.Width - (lAllPlaces * sngDigitWidth + sngFixedWidth)) / 2
 
-            PrepareGraphics(g)
-            For i As Integer = 0 To iGroups - 1
-                If i > 0 Then
-                    x += padSep
-                    If m_ShowSeparators Then DrawSeparator(g, cSeps(i), New RectangleF(x, padV, sepW, dh), m_oSeparatorColor)
-                    x += sepW + padSep
+            PrepareGraphics(oGraphics)
+            For lGroup As Integer = 0 To lGroups - 1
+                If lGroup > 0 Then
+                    sngX += sngPadSeparator
+                    If m_ShowSeparators Then DrawSeparator(oGraphics, sSeps(lGroup), New RectangleF(sngX, sngPadVertical, sngSeparatorWidth, sngDigitHeight), m_oSeparatorColor)
+                    sngX += sngSeparatorWidth + sngPadSeparator
                 End If
 
                 ' Decimals (after '.') start at the left; other groups are right-aligned.
-                Dim s As String = sGroups(i)
-                If cSeps(i) = "."c Then
-                    If s.Length > iPlaces(i) Then s = s.Substring(0, iPlaces(i))
-                    s = s.PadRight(iPlaces(i))
+                Dim sDigits As String = sGroups(lGroup)
+                If sSeps(lGroup) = "."c Then
+                    If sDigits.Length > lPlaces(lGroup) Then sDigits = sDigits.Substring(0, lPlaces(lGroup))
+                    sDigits = sDigits.PadRight(lPlaces(lGroup))
                 Else
-                    If s.Length > iPlaces(i) Then s = s.Substring(s.Length - iPlaces(i))
-                    s = s.PadLeft(iPlaces(i))
+                    If sDigits.Length > lPlaces(lGroup) Then sDigits = sDigits.Substring(sDigits.Length - lPlaces(lGroup))
+                    sDigits = sDigits.PadLeft(lPlaces(lGroup))
                 End If
 
-                For j As Integer = 0 To iPlaces(i) - 1
-                    If j > 0 Then x += sp
-                    DrawDigit(g, s.Chars(j), New RectangleF(x, padV, dw, dh), DigitType, FontDigitFont, Me.ForeColor)
-                    x += dw
+                For lDigit As Integer = 0 To lPlaces(lGroup) - 1
+                    If lDigit > 0 Then sngX += sngSpacing
+                    DrawDigit(oGraphics, sDigits.Chars(lDigit), New RectangleF(sngX, sngPadVertical, sngDigitWidth, sngDigitHeight), DigitType, FontDigitFont, Me.ForeColor)
+                    sngX += sngDigitWidth
                 Next
             Next
         End Sub
@@ -156,18 +156,18 @@ Namespace MD.LED
         Private Sub SplitText(ByVal Groups() As String, ByVal Seps() As Char)
             Dim sText As String = Me.Text
             If sText Is Nothing Then sText = ""
-            Dim iGroup As Integer = 0
-            For i As Integer = 0 To Groups.Length - 1
-                Groups(i) = ""
+            Dim lGroup As Integer = 0
+            For lIndex As Integer = 0 To Groups.Length - 1
+                Groups(lIndex) = ""
             Next
 
-            For Each c As Char In sText
-                If c = ":"c OrElse c = "."c Then
-                    iGroup += 1
-                    If iGroup >= Groups.Length Then Exit For
-                    Seps(iGroup) = c
+            For Each sChar As Char In sText
+                If sChar = ":"c OrElse sChar = "."c Then
+                    lGroup += 1
+                    If lGroup >= Groups.Length Then Exit For
+                    Seps(lGroup) = sChar
                 Else
-                    Groups(iGroup) &= c
+                    Groups(lGroup) &= sChar
                 End If
             Next
         End Sub

@@ -13,7 +13,7 @@ Namespace MD.Timing
 
 #Region " Private Variables "
 
-        Private m_eDirection As CountDirectionEnum = CountDirectionEnum.Down
+        Private m_Direction As CountDirectionEnum = CountDirectionEnum.Down
         ' The clock time when the stopwatch was last restarted (or the frozen time while stopped).
         Private m_oBaseTime As TimeSpan = TimeSpan.Zero
         Private m_oWatch As New Stopwatch
@@ -24,13 +24,13 @@ Namespace MD.Timing
 
         Public Property Direction() As CountDirectionEnum
             Get
-                Return m_eDirection
+                Return m_Direction
             End Get
             Set(ByVal value As CountDirectionEnum)
-                If value = m_eDirection Then Exit Property
+                If value = m_Direction Then Exit Property
                 ' The time so far is fixed first, so changing direction while running does not jump.
                 Rebase()
-                m_eDirection = value
+                m_Direction = value
             End Set
         End Property
 
@@ -38,7 +38,7 @@ Namespace MD.Timing
             Get
                 If Not m_oWatch.IsRunning Then Return m_oBaseTime
 
-                If m_eDirection = CountDirectionEnum.Down Then
+                If m_Direction = CountDirectionEnum.Down Then
                     Return m_oBaseTime - m_oWatch.Elapsed
                 Else
                     Return m_oBaseTime + m_oWatch.Elapsed
