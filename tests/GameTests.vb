@@ -144,6 +144,10 @@ Public Class GameTests
         Assert.IsTrue(sb.hShotClockTime.Running)
         Press(Keys.Z)
         Assert.IsFalse(sb.hShotClockTime.Running)
+        ' A reset stops a running clock, as the control window is told.
+        Press(Keys.Z)
+        Press(Keys.X)
+        Assert.IsFalse(sb.hShotClockTime.Running, "reset stops")
         Dim horn = Arm("psShotClockExpirationHorn")
         sb.hShotClockTime.Time = TimeSpan.FromMilliseconds(300)
         Click(c.btnShotClockStartStop)

@@ -159,6 +159,7 @@ Public Class OptionsTests
             o.tsDown.Text = "Dn"
             o.tsShotClockLength2.Time = TimeSpan.FromSeconds(20)
             Click(o.chkShowShotClockScreen)
+            Click(o.chkShowControlScreen)
         End Sub)
         Dim sb As frmScoreboard = Forms.frmScoreboard, c As frmController = Forms.frmController
         Assert.AreEqual(String.Join("|", "Lions", "Lions", "Dn", "Dn", Color.Purple.ToArgb(), Color.Purple.ToArgb(), m_Logo, m_Logo, m_Wav, "Up", "00:12:34", "Font", "Font", 2, True),
@@ -180,7 +181,7 @@ Public Class OptionsTests
         Assert.DoesNotThrow(Sub() Press(Keys.B))
         ' The next start loads every change, but opens without the shot clock window.
         Dim s As OptionStore = NextStart()
-        Assert.AreEqual(Changed() & "|Dn|00:00:20|0", String.Join("|", Seen(s), s.Text("Down"), s.Time("ShotClockLength2"), s.Text("ShowShotClockScreen")))
+        Assert.AreEqual(Changed() & "|Dn|00:00:20|0|0", String.Join("|", Seen(s), s.Text("Down"), s.Time("ShotClockLength2"), s.Text("ShowShotClockScreen"), s.Text("ShowControlScreen")))
     End Sub
 
     <Test>

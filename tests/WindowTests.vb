@@ -46,6 +46,19 @@ Public Class WindowTests
             Assert.AreEqual(oLed, c.lednScoreHome.Bounds)
             Assert.AreEqual(sLedFont, c.lednScoreHome.Font.Size, 0.01)
 
+            ' The display windows stretch their controls the same way.
+            For Each w As Form In New Form() {Forms.frmScoreboard, Forms.frmDisplay2, Forms.frmDisplay3}
+                Dim bShown As Boolean = w.Visible, oClient As Size = w.ClientSize
+                w.Show()
+                Dim oScore As Control = w.Controls.Find("lednScoreHome", True)(0)
+                Dim lWidth As Integer = oScore.Width
+                w.ClientSize = New Size(oClient.Width * 2, oClient.Height)
+                Pump(100)
+                Assert.AreEqual(lWidth * 2, oScore.Width, 2, w.Name)
+                w.ClientSize = oClient
+                w.Visible = bShown
+            Next
+
             Press(Keys.F11, c)
             Assert.AreEqual(Screen.FromControl(c).Bounds, c.Bounds)
             Assert.AreEqual(FormBorderStyle.None, c.FormBorderStyle)

@@ -57,6 +57,8 @@ Public Class frmDisplay2
 
             m_oCover.Cover()
 
+            m_oStretch.StretchProps()
+
             m_oCover.Uncover()
 
             'Resize text

@@ -82,6 +82,8 @@ Public Class frmDisplay3
 
             Me.m_oCover.Cover()
 
+            Me.m_oStretch.StretchProps()
+
             Me.m_oCover.Uncover()
 
             ' All three TextAutoSize fields are assigned together in Load, so checking one covers

@@ -259,6 +259,10 @@ Public Class frmOptions
         End If
     End Sub
 
+    Private Sub chkShowControlScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowControlScreen.Click
+        PageOptionStore.Text("ShowControlScreen") = chkShowControlScreen.CheckState
+    End Sub
+
     Private Sub chkSaveWindowState_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSaveWindowState.Click
         ' Same Click pattern as chkShowShotClockScreen: only user clicks reach the store.
         PageOptionStore.Text("SaveWindowState") = chkSaveWindowState.CheckState

@@ -1289,7 +1289,8 @@ Public Class frmScoreboard
 
             ' free cover currently protecting screen from redraw
             m_oCover.Cover()
-            ' Covers and uncovers the form right away.
+            ' The controls are restretched while the form is covered.
+            m_oStretch.StretchProps()
             m_oCover.Uncover()
 
             ' Every resize pushes all options to all windows again, not only to this form.

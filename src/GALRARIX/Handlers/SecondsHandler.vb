@@ -240,6 +240,8 @@ Namespace GALRARIX.Handlers
             RaiseEvent TimeChanging(m_oTimeKeeper.ClockTime, NewTime, ChangingReason, Cancel)
             If Cancel Then Exit Sub
 
+            ' A new time stops the clock, as the RunningChanged(False) below tells the listeners.
+            m_oTimeKeeper.Running = False
             m_oTimeKeeper.ClockTime = NewTime
             m_TimeEmpty = False
             UpdateValue(NewTime)
