@@ -16,15 +16,15 @@ Public Class frmDisplay2
 
 #Region " Form events "
 
-    Private Sub frmScoreboard_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmDisplay2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
-    Private Sub frmScoreboard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDisplay2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing this window is handed to the main scoreboard along with the event args.
         frmScoreboard.CloseScoreboard(e)
     End Sub
-    Friend Sub frmScoreboard_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Friend Sub frmDisplay2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Select Case e.KeyCode
             ' KeyPreview is on, so keys reach this handler first; F11 is left out so it is not
@@ -32,14 +32,14 @@ Public Class frmDisplay2
             Case Keys.F11
                 'F11 is handled by shapecontainer1.keydown
             Case Else
-                'pass this to form1
+                'pass this to frmScoreboard
                 frmScoreboard.frmScoreboard_KeyDown(sender, e)
         End Select
     End Sub
     Private Sub frmDisplay2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         frmScoreboard.frmScoreboard_KeyUp(sender, e)
     End Sub
-    Private Sub frmScoreboard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDisplay2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         m_oStretch = New MD.Common.Stretch(Me, Nothing)
         m_oStretch.RecordProps()
@@ -49,7 +49,7 @@ Public Class frmDisplay2
         tasBottomRow = New MD.Common.TextAutoSize(False, lblTolHome, lblDown, lblToGo, lblBallOn, lblPeriod, lblTolVisitor)
 
     End Sub
-    Private Sub frmScoreboard_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmDisplay2_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
 
         ' Load creates the stretcher, so this guard skips SizeChanged events raised before Load,
         ' such as the one from setting ClientSize during designer setup.

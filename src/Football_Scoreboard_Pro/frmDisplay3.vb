@@ -17,12 +17,12 @@ Public Class frmDisplay3
 
     End Sub
 
-    Private Sub frmScoreboard_FormClosed(ByVal sender As Object, _
+    Private Sub frmDisplay3_FormClosed(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 
-    Private Sub frmScoreboard_FormClosing(ByVal sender As Object, _
+    Private Sub frmDisplay3_FormClosing(ByVal sender As Object, _
                                           ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                           Handles MyBase.FormClosing
 
@@ -31,7 +31,7 @@ Public Class frmDisplay3
 
     End Sub
 
-    Friend Sub frmScoreboard_KeyDown(ByVal sender As Object, _
+    Friend Sub frmDisplay3_KeyDown(ByVal sender As Object, _
                                      ByVal e As System.Windows.Forms.KeyEventArgs) _
                                      Handles MyBase.KeyDown
 
@@ -56,7 +56,7 @@ Public Class frmDisplay3
 
     End Sub
 
-    Private Sub frmScoreboard_Load(ByVal sender As Object, _
+    Private Sub frmDisplay3_Load(ByVal sender As Object, _
                                    ByVal e As System.EventArgs) Handles Me.Load
 
         ' This is done in Load so it runs after InitializeComponent has placed every control.
@@ -73,7 +73,7 @@ Public Class frmDisplay3
     Private tasPlayClock As MD.Common.TextAutoSize
     Private tasBottomRow As MD.Common.TextAutoSize
 
-    Private Sub frmScoreboard_SizeChanged(ByVal sender As Object, _
+    Private Sub frmDisplay3_SizeChanged(ByVal sender As Object, _
         ByVal e As System.EventArgs) Handles MyBase.SizeChanged
 
         ' m_oStretch stays Nothing until Load, so this skips resize work when SizeChanged fires

@@ -11,12 +11,12 @@ Public Class frmDisplay384x144
     Dim tasPlayClock As MD.Common.TextAutoSize
     Dim tasBottomRow As MD.Common.TextAutoSize
 
-    Private Sub frmScoreboard_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDisplay384x144_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Call the close routine
         frmScoreboard.CloseScoreboard(e)
     End Sub
 
-    Friend Sub frmScoreboard_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Friend Sub frmDisplay384x144_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             ' F11 is deliberately not forwarded to frmScoreboard. Every other key goes through
             ' unchanged.
@@ -36,7 +36,7 @@ Public Class frmDisplay384x144
         frmScoreboard.frmScoreboard_KeyUp(sender, e)
     End Sub
 
-    Private Sub frmScoreboard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDisplay384x144_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Create the Auto Size text classes
         tasTeamNames = New MD.Common.TextAutoSize(False, lblTeamNameHome, lblTeamNameVisitor)
         tasPlayClock = New MD.Common.TextAutoSize(False, lblPlayClock)

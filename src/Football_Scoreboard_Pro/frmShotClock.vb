@@ -26,7 +26,7 @@ Public Class frmShotClock
 
     End Sub
 
-    Private Sub frmScoreboard_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmShotClock_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         frmScoreboard.CloseScoreboard(e)
     End Sub
 
