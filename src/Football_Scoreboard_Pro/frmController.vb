@@ -315,11 +315,7 @@ Public Class frmController
         Call frmScoreboard.ScoreHomePlus2()
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is wired to btnScoreHomePlus6 and adds 6. The +3 button is
-    ''' handled by btnScoreHomePlus3_Click_1.
-    ''' </summary>
-    Private Sub btnScoreHomePlus3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreHomePlus6.Click
+    Private Sub btnScoreHomePlus6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreHomePlus6.Click
         Call frmScoreboard.ScoreHomePlus6()
     End Sub
 
@@ -331,11 +327,7 @@ Public Class frmController
         Call frmScoreboard.ScoreVisitorPlus2()
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is wired to btnScoreVisitorPlus6 and adds 6. The +3 button is
-    ''' handled by btnScoreVisitorPlus3_Click_1.
-    ''' </summary>
-    Private Sub btnScoreVisitorPlus3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus6.Click
+    Private Sub btnScoreVisitorPlus6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus6.Click
         Call frmScoreboard.ScoreVisitorPlus6()
     End Sub
 
@@ -444,11 +436,11 @@ Public Class frmController
         Call frmScoreboard.GameClockSwitch()
     End Sub
 
-    Private Sub btnScoreHomePlus3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreHomePlus3.Click
+    Private Sub btnScoreHomePlus3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreHomePlus3.Click
         Call frmScoreboard.ScoreHomePlus3()
     End Sub
 
-    Private Sub btnScoreVisitorPlus3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus3.Click
+    Private Sub btnScoreVisitorPlus3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus3.Click
         Call frmScoreboard.ScoreVisitorPlus3()
     End Sub
 

@@ -13,7 +13,7 @@ Public Class frmOptions
 
     End Sub
 
-    Private Sub TextSelect4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTitle.Load
+    Private Sub tsTitle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTitle.Load
 
     End Sub
 
