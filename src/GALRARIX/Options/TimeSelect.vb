@@ -125,7 +125,7 @@ Partial Friend Class TimeSelect
             m_lMaxHours = value
             ' Maximum is one past the limit and Minimum is -1, so the arrows can step one past
             ' either end. ValueChanged then wraps the value, e.g. 99 up to 100 becomes 0.
-            nudHours.Maximum = CDec(value + 1)
+            nudHours.Maximum = value + 1
             UpdateSize()
             ' A lower maximum can clamp the current box value, and the wrap handler turns that
             ' into 0, so the stored time is rebuilt from the boxes.
@@ -139,7 +139,7 @@ Partial Friend Class TimeSelect
         End Get
         Set(value As Long)
             m_lMaxMinutes = value
-            nudMinutes.Maximum = CDec(value + 1)
+            nudMinutes.Maximum = value + 1
             UpdateSize()
             RecalcTime()
         End Set
@@ -151,7 +151,7 @@ Partial Friend Class TimeSelect
         End Get
         Set(value As Long)
             m_lMaxSeconds = value
-            nudSeconds.Maximum = CDec(value + 1)
+            nudSeconds.Maximum = value + 1
             UpdateSize()
             RecalcTime()
         End Set
@@ -163,7 +163,7 @@ Partial Friend Class TimeSelect
 
     Private Sub UpdateTime()
         Dim lTotalSeconds As Long
-        Dim lHoursVal As Long
+        Dim lBoxVal As Long
 
         ' The total is read once up front because each Value assignment below raises ValueChanged,
         ' which rebuilds m_oTime from the boxes. Fractions of a second are rounded by CLng.
@@ -172,32 +172,32 @@ Partial Friend Class TimeSelect
         ' A hidden unit is skipped, so its share stays in the remainder for the next box. With
         ' hours hidden, 5405 s shows as 90 minutes and 5 seconds.
         If m_lMaxHours > 0 Then
-            lHoursVal = lTotalSeconds \ 3600
-            lTotalSeconds -= (lHoursVal * 3600)
+            lBoxVal = lTotalSeconds \ 3600
+            lTotalSeconds -= (lBoxVal * 3600)
             ' A value over the limit is capped rather than carried, e.g. 6000 s with hours hidden
             ' and MaxMinutes 99 shows 99 minutes.
-            nudHours.Value = Math.Min(lHoursVal, m_lMaxHours)
+            nudHours.Value = Math.Min(lBoxVal, m_lMaxHours)
         End If
 
         If m_lMaxMinutes > 0 Then
-            lHoursVal = lTotalSeconds \ 60
-            lTotalSeconds -= (lHoursVal * 60)
-            nudMinutes.Value = Math.Min(lHoursVal, m_lMaxMinutes)
+            lBoxVal = lTotalSeconds \ 60
+            lTotalSeconds -= (lBoxVal * 60)
+            nudMinutes.Value = Math.Min(lBoxVal, m_lMaxMinutes)
         End If
 
         If m_lMaxSeconds > 0 Then
-            lHoursVal = lTotalSeconds \ 1
-            lTotalSeconds -= lHoursVal
-            nudSeconds.Value = Math.Min(lHoursVal, m_lMaxSeconds)
+            lBoxVal = lTotalSeconds \ 1
+            lTotalSeconds -= lBoxVal
+            nudSeconds.Value = Math.Min(lBoxVal, m_lMaxSeconds)
         End If
     End Sub
 
     Private Sub RecalcTime()
         Dim dTotalSeconds As Double
 
-        dTotalSeconds = CDbl(nudSeconds.Value)
-        dTotalSeconds += CDbl(nudMinutes.Value * CDec(60))
-        dTotalSeconds += CDbl(nudHours.Value * CDec(3600))
+        dTotalSeconds = nudSeconds.Value
+        dTotalSeconds += nudMinutes.Value * 60
+        dTotalSeconds += nudHours.Value * 3600
 
         m_oTime = TimeSpan.FromSeconds(dTotalSeconds)
     End Sub
@@ -209,11 +209,10 @@ Partial Friend Class TimeSelect
     End Sub
 
     Private Sub UpdateSize()
-        Dim lTemp As Long
         Dim lX As Long
         Dim lTopBump As Long
         Dim lBottomBump As Long
-        Dim sngDrop As Boolean
+        Dim NeedColon As Boolean
 
         ' Centres the shorter of the label and the boxes, e.g. box 20 and label 13 put the label 4
         ' down (3.5 rounded) and the boxes at 0.
@@ -230,26 +229,26 @@ Partial Friend Class TimeSelect
                                              nudHours.Height)
             lX = nudHours.Right
             ' Marks that a box was already placed, so the next shown box needs a colon before it.
-            sngDrop = True
+            NeedColon = True
             nudHours.Visible = True
         Else
             nudHours.Visible = False
         End If
 
         If m_lMaxMinutes > 0 Then
-            lblColonHM.Visible = sngDrop
-            If sngDrop Then
+            lblColonHM.Visible = NeedColon
+            If NeedColon Then
                 lblColonHM.Location = New Point(CInt(lX), _
                                                 CInt(lBottomBump + (nudHours.Height - lblColonHM.Height) / 2.0))
                 lX = lblColonHM.Right
-                sngDrop = False
+                NeedColon = False
             End If
             nudMinutes.Bounds = New Rectangle(CInt(lX), _
                                                CInt(lBottomBump), _
                                                CInt(m_lBoxWidthMinutes), _
                                                nudMinutes.Height)
             lX = nudMinutes.Right
-            sngDrop = True
+            NeedColon = True
             nudMinutes.Visible = True
         Else
             lblColonHM.Visible = False
@@ -257,19 +256,19 @@ Partial Friend Class TimeSelect
         End If
 
         If m_lMaxSeconds > 0 Then
-            lblColonMS.Visible = sngDrop
-            If sngDrop Then
+            lblColonMS.Visible = NeedColon
+            If NeedColon Then
                 lblColonMS.Location = New Point(CInt(lX), _
                                                 CInt(lBottomBump + (nudMinutes.Height - lblColonMS.Height) / 2.0))
                 lX = lblColonMS.Right
-                sngDrop = False
+                NeedColon = False
             End If
             nudSeconds.Bounds = New Rectangle(CInt(lX), _
                                                CInt(lBottomBump), _
                                                CInt(m_lBoxWidthSeconds), _
                                                nudSeconds.Height)
             lX = nudSeconds.Right
-            sngDrop = True
+            NeedColon = True
             nudSeconds.Visible = True
         Else
             lblColonMS.Visible = False
@@ -302,9 +301,9 @@ Partial Friend Class TimeSelect
         lblName.Text = m_sTimeLabel
         ' Maxima must be set before UpdateTime writes box values, or those values could fall
         ' outside the range.
-        nudHours.Maximum = CDec(m_lMaxHours + 1)
-        nudMinutes.Maximum = CDec(m_lMaxMinutes + 1)
-        nudSeconds.Maximum = CDec(m_lMaxSeconds + 1)
+        nudHours.Maximum = m_lMaxHours + 1
+        nudMinutes.Maximum = m_lMaxMinutes + 1
+        nudSeconds.Maximum = m_lMaxSeconds + 1
 
         UpdateFontForLabel()
         UpdateFontForTime()
@@ -337,9 +336,9 @@ Partial Friend Class TimeSelect
         ' Going below 0 wraps to the limit and going above wraps to 0. Setting Value here raises
         ' ValueChanged again, and that second call raises TimeChanged.
         If nudHours.Value < 0 Then
-            nudHours.Value = CDec(m_lMaxHours)
-        ElseIf nudHours.Value > CDec(m_lMaxHours) Then
-            nudHours.Value = CDec(0)
+            nudHours.Value = m_lMaxHours
+        ElseIf nudHours.Value > m_lMaxHours Then
+            nudHours.Value = 0
         Else
             RecalcTime()
             RaiseEvent TimeChanged(Me, m_oTime)
@@ -352,9 +351,9 @@ Partial Friend Class TimeSelect
 
     Private Sub nudMinutes_ValueChanged(sender As Object, e As EventArgs) Handles nudMinutes.ValueChanged
         If nudMinutes.Value < 0 Then
-            nudMinutes.Value = CDec(m_lMaxMinutes)
-        ElseIf nudMinutes.Value > CDec(m_lMaxMinutes) Then
-            nudMinutes.Value = CDec(0)
+            nudMinutes.Value = m_lMaxMinutes
+        ElseIf nudMinutes.Value > m_lMaxMinutes Then
+            nudMinutes.Value = 0
         Else
             RecalcTime()
             RaiseEvent TimeChanged(Me, m_oTime)
@@ -367,9 +366,9 @@ Partial Friend Class TimeSelect
 
     Private Sub nudSeconds_ValueChanged(sender As Object, e As EventArgs) Handles nudSeconds.ValueChanged
         If nudSeconds.Value < 0 Then
-            nudSeconds.Value = CDec(m_lMaxSeconds)
-        ElseIf nudSeconds.Value > CDec(m_lMaxSeconds) Then
-            nudSeconds.Value = CDec(0)
+            nudSeconds.Value = m_lMaxSeconds
+        ElseIf nudSeconds.Value > m_lMaxSeconds Then
+            nudSeconds.Value = 0
         Else
             RecalcTime()
             RaiseEvent TimeChanged(Me, m_oTime)
@@ -390,17 +389,10 @@ Partial Friend Class TimeSelect
     End Sub
 
     Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As System.Windows.Forms.BoundsSpecified)
-        Dim myLabel As Label
-        Dim myTextBox As NumericUpDown
-
-        myLabel = lblName
-        myLabel.Scale(factor)
-        myTextBox = nudHours
-        myTextBox.Scale(factor)
-        myTextBox = nudMinutes
-        myTextBox.Scale(factor)
-        myTextBox = nudSeconds
-        myTextBox.Scale(factor)
+        lblName.Scale(factor)
+        nudHours.Scale(factor)
+        nudMinutes.Scale(factor)
+        nudSeconds.Scale(factor)
 
         ' Widths are stored values that UpdateSize uses for layout, so they must scale along with
         ' the child controls.
