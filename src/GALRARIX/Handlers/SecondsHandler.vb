@@ -264,7 +264,7 @@ Namespace GALRARIX.Handlers
             ' An empty time shows blank digits, whatever the clock holds.
             If m_TimeEmpty Then Return ""
 
-            Dim lSeconds As Int64 = TheTime.Ticks
+            Dim lTicks As Int64 = TheTime.Ticks
             'adjust upwards so we get the correct display numbers
             If m_oTimeKeeper.Direction = MD.Timing.TimeKeeper.CountDirectionEnum.Down Then
                 On Error Resume Next
@@ -272,10 +272,10 @@ Namespace GALRARIX.Handlers
                 ' rounds up: 4.2 s = 42,000,000 ticks + 9,999,999 = 51,999,999, shown as 5, while
                 ' exactly 5 s shows 5. If the addition overflows, it is skipped and the value is
                 ' truncated instead.
-                lSeconds += 9999999
+                lTicks += TimeSpan.TicksPerSecond - 1
                 On Error GoTo 0
             End If
-            Return CStr(lSeconds \ TimeSpan.TicksPerSecond)
+            Return CStr(lTicks \ TimeSpan.TicksPerSecond)
         End Function
 
         Private Sub LEDNumberKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
@@ -364,7 +364,7 @@ SkipSet:
         End Sub
 
         Private Sub DoTimeCalculation(ByVal TimeDelta As TimeSpan)
-            Dim newTime As TimeSpan = New TimeSpan(0)
+            Dim newTime As TimeSpan = TimeSpan.Zero
             ' When empty, a calculation starts from zero.
             If Not m_TimeEmpty Then
                 newTime = m_oTimeKeeper.ClockTime
